@@ -1,0 +1,12 @@
+Class MyApplication
+
+Public Event UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs)
+
+Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
+
+    ' Ends the application rather than continuing after an exception reaches this handler.
+    e.ExitApplication = True
+
+End Sub
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class TasteAnzeige_einprägen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox16 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox9 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox15 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox11 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox13 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox45 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox44 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox43 As System.Windows.Forms.CheckBox
+    Friend WithEvents TrackBar2 As System.Windows.Forms.TrackBar
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TrackBar3 As System.Windows.Forms.TrackBar
+    Friend WithEvents CheckBox46 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox47 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox48 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox49 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox51 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox62 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox61 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox57 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox56 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox53 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox55 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox60 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox59 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox54 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox37 As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents CheckBox94 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox85 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox82 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox83 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox86 As System.Windows.Forms.CheckBox
+End Class
