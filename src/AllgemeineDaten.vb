@@ -70,6 +70,9 @@ Module AllgemeineDaten
     Public TasteAnzeigeVertiefen_aktiv As Boolean
 
     Public Betriebszeichen_anzeigen As Boolean
+    Public Buffer_Betriebszeichen_anzeigen As Boolean
+
+    Public ZufallsZeichen As String = ""
 
     ''' <summary>
     ''' Refers to TasteAnzeige_vertiefen, not to the form that the fields above come from.

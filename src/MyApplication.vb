@@ -1,6 +1,5 @@
-Class MyApplication
-
-Public Event UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs)
+Namespace My
+Partial Friend Class MyApplication
 
 Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
 
@@ -10,3 +9,4 @@ Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As 
 End Sub
 
 End Class
+End Namespace

@@ -189,7 +189,7 @@ Partial Public Class TasteAnzeige_einprägen
         ZufallsZeichenFestlegen()
         Exit Sub
 L0:
-        FehlerNachricht("RS232OhneKeyer_Anzeige - Load")
+        TastenSound.FehlerNachricht("RS232OhneKeyer_Anzeige - Load")
     End Sub
 
     Public Sub Geschwindigket_nach_Gehörlesen()
@@ -202,7 +202,7 @@ L0:
     Private Sub RS232OhneKeyer_Anzeige_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub RS232OhneKeyer_Anzeige_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RS232OhneKeyer_Anzeige_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         ' Hiding the form also raises this event; only showing it reloads the settings.
         If Me.Visible Then LoadOrVisible()
     End Sub

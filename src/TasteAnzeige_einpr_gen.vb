@@ -236,7 +236,7 @@ Partial Public Class TasteAnzeige_einprägen
         Button2.Select()
     End Sub
 
-    Private Sub Geben_Anzeige_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Geben_Anzeige_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Prolog.FormAbbruch()
     End Sub
 #End Region

@@ -411,7 +411,7 @@ Public Class TasteAnzeige_vertiefen
         Button2.Select()
         Exit Sub
 Fehler:
-        FehlerNachricht("TasteAnzeige_vertiefen.Button3_Click - (Gebevorlage drucken)")
+        TastenSound.FehlerNachricht("TasteAnzeige_vertiefen.Button3_Click - (Gebevorlage drucken)")
     End Sub
 
 

@@ -314,7 +314,7 @@ Partial Public Class TasteAnzeige_einprägen
         Next 'Betriebszeichen
         Exit Sub
 Error_AnKlicken:
-        Call FehlerNachricht("RS232OhneKeyer_Anzeige - AnKlicken")
+        Call TastenSound.FehlerNachricht("RS232OhneKeyer_Anzeige - AnKlicken")
     End Sub
 
     ''' <summary>
