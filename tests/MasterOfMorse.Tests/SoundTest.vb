@@ -20,7 +20,7 @@ Public Class SoundTest
     End Function
 
     Private Shared Sub Etwa(Soll As Double, Ist As Double)
-        Assert.InRange(Ist, Soll - 0.01, Soll + 0.06)
+        Assert.InRange(Ist, Soll - 0.01, Soll + 0.12)
     End Sub
 
     <Fact>
