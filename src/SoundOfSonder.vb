@@ -41,7 +41,8 @@ Module SoundOfSonder
         End If
         If Geraet Is Nothing Then Geraet = New Microsoft.DirectX.DirectSound.Device : Geraet.SetCooperativeLevel(Prolog, Microsoft.DirectX.DirectSound.CooperativeLevel.Normal)
         Puffer = New Microsoft.DirectX.DirectSound.SecondaryBuffer(AktPfad & "\Daten\" & Name & ".dat", Geraet)
-        ' LautStaerke 0 … TrackBar1.Maximum sets the amplitude linearly: 2000·log10(LautStaerke / Maximum) hundredths of dB (half = −6 dB, 0 = −10000 = silent).
+        ' LautStaerke 0 … Hören_einprägen.TrackBar1.Maximum scales the amplitude linearly: volume in
+        ' hundredths of dB = 2000·log10(LautStaerke / Maximum), so half is −602 and 0 is −10000 (silent).
         Puffer.Volume = Math.Max(-10000, 2000 * Math.Log10(LautStaerke / Hören_einprägen.TrackBar1.Maximum))
         Puffer.Play(0, Microsoft.DirectX.DirectSound.BufferPlayFlags.Default)
         Do While Puffer.Status.Playing
