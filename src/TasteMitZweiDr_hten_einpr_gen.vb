@@ -185,8 +185,9 @@ PROC_ERR:
     End Function
 
     Public Sub Refferenz(ByVal Zeit As Double)
-        ' Half-weight running average: an old value of 600 and a new time of 500 give 550. It
-        ' starts at 0, so the first value is halved.
+        ' Half-weight running average: an old value of 600 and a new time of 500 give 550. The
+        ' first value starts it.
+        If MittelWert = 0 Then MittelWert = Zeit
         MittelWert = Math.Round((MittelWert + Zeit) / 2, 2)
         Refferenz_Dit = MittelWert
         ' 60000 / dit in tenths of a millisecond: a dit of 600 shows as 100.

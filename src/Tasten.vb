@@ -32,10 +32,10 @@ Public Class Tasten
         On Error GoTo L0
         LeseINI_Tasten()
         LeseINI_Time()
-        Me.Text = LeseLabelTexte(240)
+        Me.Text = LeseLabelTexte(16)
         Me.BackColor = Hintergrund
         Label1.ForeColor = Farbe
-        Button2.Text = LeseLabelTexte(241)
+        Button2.Text = LeseLabelTexte(85)
         Button2.Visible = False
         ' Open_RS232_Port fills the list only while Label1 shows text 12.
         Label1.Text = LeseLabelTexte(12)

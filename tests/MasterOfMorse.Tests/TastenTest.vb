@@ -1,0 +1,211 @@
+' Keying practice "Geben einprägen" through the form Tasten and the Morse key stand-in
+' (stubs/morsetaste: LD_PRELOAD, MOM_TASTE and MOM_TASTE_PORT set for the test host).
+Imports System.Reflection
+Imports System.Threading
+
+Public Class TastenTest
+
+    Private ReadOnly T As Tasten
+    Private ReadOnly A As TasteAnzeige_einprägen
+    Private ReadOnly Port As String = Environment.GetEnvironmentVariable("MOM_TASTE_PORT")
+
+    Public Sub New()
+        Programm.Vorbereiten()
+        T = Formular(Of Tasten)()
+        A = Formular(Of TasteAnzeige_einprägen)()
+        AllgemeineDaten.Akt_Geben = "Geben_Einprägen"
+    End Sub
+
+    ''' <summary>Shows Tasten as Prolog's keying button does and chooses the stand-in's port.</summary>
+    Private Sub PortWählen()
+        T.Visible = True
+        T.ListBox1.SelectedItem = Port
+    End Sub
+
+    ''' <summary>
+    ''' Runs the keying loop as Tasten's Button2 starts it, on this thread; Ablauf runs meanwhile on a
+    ''' background thread once the loop polls, and the loop ends through ExitTasten.
+    ''' </summary>
+    Private Sub Üben(Ablauf As Action)
+        PortWählen()
+        Dim Fehler As Exception = Nothing
+        Dim Ton = TastenSound.dsBuffer
+        Dim Läufer As New Thread(
+            Sub()
+                Try
+                    Do While TastenSound.dsBuffer Is Ton : Thread.Sleep(10) : Loop
+                    Thread.Sleep(300)
+                    Ablauf()
+                Catch ex As Exception
+                    Fehler = ex
+                Finally
+                    Im(Sub() T.ExitTasten())
+                End Try
+            End Sub) With {.IsBackground = True}
+        Läufer.Start()
+        T.Button2.PerformClick()
+        Do While Läufer.IsAlive : Application.DoEvents() : Thread.Sleep(5) : Loop
+        If Fehler IsNot Nothing Then Throw New Exception(Fehler.Message, Fehler)
+    End Sub
+
+    ''' <summary>Runs on the forms' thread (the loop's DoEvents) and waits for it.</summary>
+    Private Sub Im(Aktion As Action)
+        T.Invoke(Aktion)
+    End Sub
+
+    ''' <summary>Keys "." 100 ms, "-" 300 ms, 100 ms apart, " " a letter gap of 300 ms; then 1 s up.</summary>
+    Private Shared Sub Geben(Morse As String)
+        For Each c In Morse
+            If c = " "c Then Thread.Sleep(200) : Continue For
+            Taste("1"c) : Thread.Sleep(If(c = "."c, 100, 300)) : Taste("0"c) : Thread.Sleep(100)
+        Next
+        Thread.Sleep(1000)
+    End Sub
+
+    Private Shared Sub Taste(Zustand As Char)
+        Using f As New IO.FileStream(Environment.GetEnvironmentVariable("MOM_TASTE"), IO.FileMode.OpenOrCreate, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+            f.WriteByte(AscW(Zustand))
+        End Using
+    End Sub
+
+    ''' <summary>Checks Box and clears every other character box.</summary>
+    Private Sub Nur(Box As CheckBox)
+        Box.Checked = True
+        For n = 1 To 94
+            Dim b = A.Controls.Find("CheckBox" & n, True)
+            If b.Length > 0 AndAlso n <> 37 AndAlso (n < 42 Or n = 50 Or n > 51) AndAlso b(0) IsNot Box Then CType(b(0), CheckBox).Checked = False
+        Next
+    End Sub
+
+    ''' <summary>The characters of the groups shown, without the separators.</summary>
+    Private Function Gruppen() As String
+        Return A.Label3.Text.Replace(" * ", "")
+    End Function
+
+    Private Sub GruppenAus(Zeichen As String)
+        Assert.True(Gruppen().All(Function(c) Zeichen.Contains(c)), A.Label3.Text)
+    End Sub
+
+    Private Shared Sub Schieben(Regler As TrackBar, Wert As Integer)
+        Regler.Value = Wert
+        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Regler, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub Tasten_listet_die_Ports_und_öffnet_den_gewählten()
+        T.RS232PortName = ""
+        File.SchreibeINI_Tasten()
+        T.Visible = True
+        Assert.Equal(LeseLabelTexte(19), T.Label1.Text)
+        Assert.Contains(Port, T.ListBox1.Items.Cast(Of String)())
+        Assert.False(T.Button2.Visible)
+        T.ListBox1.SelectedItem = Port
+        Assert.True(T.SerialPort1.IsOpen)
+        Assert.Equal(Port & " " & LeseLabelTexte(18), T.Label1.Text)
+        Assert.True(T.Button2.Visible)
+        T.ExitTasten()
+        Assert.False(T.SerialPort1.IsOpen)
+        T.Visible = False
+    End Sub
+
+    <Fact>
+    Public Sub Geben_von_K_zeigt_K_und_die_Handgeschwindigkeit()
+        Üben(Sub() Geben("-.-"))
+        Assert.Equal("K * ", A.TextBox2.Text)
+        Assert.InRange(CInt(A.Label2.Text), 55, 65)
+        Assert.Equal(CInt(A.Label2.Text), T.HandGeschwindigkeit)
+    End Sub
+
+    <Fact>
+    Public Sub Richtig_gegebene_Gruppe_zählt_spielt_fb_und_zeigt_Eule()
+        Dim Zähler, Fortschritt As Integer
+        Üben(Sub()
+                 Im(Sub()
+                        A.RadioButton1.Checked = True
+                        Nur(A.CheckBox5)
+                        Zähler = CInt(A.Label4.Text) : Fortschritt = A.ProgressBar1.Value
+                        T.FB_Ein = "EIN" : T.EulenZähler = 49
+                        A.PictureBox1.Visible = False
+                    End Sub)
+                 Assert.Equal("EEEEE * ", A.Label3.Text)
+                 SpurLeeren()
+                 Geben(". . . . .")
+             End Sub)
+        Assert.Equal(Zähler + 1, CInt(A.Label4.Text))
+        Assert.Equal(Fortschritt + 1, A.ProgressBar1.Value)
+        Assert.Equal("", A.TextBox2.Text)
+        Assert.True(A.PictureBox1.Visible)
+        Assert.Equal({"!# f", "!# b"}, GespielteDateien().Where(Function(d) d.StartsWith("!# ")).Take(2))
+    End Sub
+
+    <Fact>
+    Public Sub Zeichenwahl_Vorgaben_Alle_Keine_und_Gruppenzahl_ändern_die_Gruppen()
+        Using m As New MeldungsBeantworter()
+            Üben(Sub() Im(
+                Sub()
+                    For Each v In {(A.CheckBox44, "TNDB6"), (A.CheckBox45, "EAWJ1"), (A.CheckBox47, "MOØISH5"), (A.CheckBox48, "RLYQKF"), (A.CheckBox51, "UV423")}
+                        v.Item1.Checked = True
+                        GruppenAus(v.Item2)
+                    Next
+                    A.RadioButton3.Checked = True
+                    Assert.Equal(3, Split(A.Label3.Text, " * ").Length - 1)
+                    A.Button3.PerformClick()
+                    A.Button4.PerformClick()
+                    GruppenAus("234")
+                    Assert.Empty(m.Meldungen)
+                    A.Button6.PerformClick()
+                    A.CheckBox1.Checked = True
+                    Assert.Equal("AAAAA * AAAAA * AAAAA * ", A.Label3.Text)
+                    A.Button5.PerformClick()
+                    GruppenAus("AØ123456789")
+                    Assert.NotEqual("", Gruppen().Replace("A", ""))
+                    A.RadioButton1.Checked = True
+                End Sub))
+            Assert.Equal({LeseLabelTexte(50)}, m.Meldungen)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Tonhöhe_und_Lautstärke_bauen_den_Mithörton_und_die_Taste_schaltet_ihn()
+        Dim Töne As New List(Of Object)
+        Üben(Sub()
+                 Im(Sub()
+                        Schieben(A.TrackBar2, 1000)
+                        Töne.Add(TastenSound.dsBuffer)
+                        Schieben(A.TrackBar3, -1000)
+                        Töne.Add(TastenSound.dsBuffer)
+                    End Sub)
+                 SpurLeeren()
+                 Geben("-")
+             End Sub)
+        Assert.Equal(1000, T.Tonhöhe)
+        Assert.Equal(-1000, T.LautsträrkeTasten)
+        Assert.NotSame(Töne(0), Töne(1))
+        ' Half a second of samples crosses zero twice per period.
+        Dim Wechsel = Enumerable.Range(1, 22049).Count(Function(i) Math.Sign(CInt(TastenSound.HilfsBuffer(i))) <> Math.Sign(CInt(TastenSound.HilfsBuffer(i - 1))))
+        Assert.InRange(Wechsel, 950, 1050)
+        Dim Ton = SpurZeilen().Where(Function(z) z(2) = "tone").ToList()
+        Assert.Equal({"Play", "Stop"}, Ton.Select(Function(z) z(1)))
+        Assert.InRange(CDbl(Ton(1)(0)) - CDbl(Ton(0)(0)), 280, 340)
+    End Sub
+
+    <Fact>
+    Public Sub Button1_speichert_Tasten_ini_und_die_nächste_Anzeige_liest_sie()
+        Üben(Sub() Im(Sub()
+                          T.Tonhöhe = 900
+                          A.Button1.PerformClick()
+                      End Sub))
+        Assert.True(Formular(Of Prolog)().Visible)
+        Assert.False(A.Visible)
+        Assert.Contains("""COM-Port=" & Port & """", IO.File.ReadAllLines("Tasten.ini"))
+        Assert.Contains("""Tonhöhe=900""", IO.File.ReadAllLines("Tasten.ini"))
+        Formular(Of Prolog)().Visible = False
+        T.RS232PortName = ""
+        T.Visible = True
+        Assert.Equal(Port, T.RS232PortName)
+        Assert.True(T.SerialPort1.IsOpen)
+        T.ExitTasten()
+        T.Visible = False
+    End Sub
+
+End Class
