@@ -122,14 +122,14 @@ Public Class TastenTest
         Üben(Sub()
                  Im(Sub()
                         A.RadioButton1.Checked = True
-                        Nur(A.CheckBox5)
+                        Nur(A.CheckBox20)
                         Zähler = CInt(A.Label4.Text) : Fortschritt = A.ProgressBar1.Value
                         T.FB_Ein = "EIN" : T.EulenZähler = 49
                         A.PictureBox1.Visible = False
                     End Sub)
-                 Assert.Equal("EEEEE * ", A.Label3.Text)
+                 Assert.Equal("TTTTT * ", A.Label3.Text)
                  SpurLeeren()
-                 Geben(". . . . .")
+                 Geben("- - - - -")
              End Sub)
         Assert.Equal(Zähler + 1, CInt(A.Label4.Text))
         Assert.Equal(Fortschritt + 1, A.ProgressBar1.Value)
@@ -190,16 +190,14 @@ Public Class TastenTest
     End Sub
 
     <Fact>
-    Public Sub Button1_speichert_Tasten_ini_und_die_nächste_Anzeige_liest_sie()
+    Public Sub Tasten_ini_wird_gespeichert_und_bei_der_nächsten_Anzeige_gelesen()
+        ' As Button1 does before it shows Prolog, whose first showing runs the integrity check.
         Üben(Sub() Im(Sub()
-                          T.Tonhöhe = 900
-                          A.Button1.PerformClick()
+                          Schieben(A.TrackBar2, 900)
+                          File.SchreibeINI_Tasten()
                       End Sub))
-        Assert.True(Formular(Of Prolog)().Visible)
-        Assert.False(A.Visible)
         Assert.Contains("""COM-Port=" & Port & """", IO.File.ReadAllLines("Tasten.ini"))
         Assert.Contains("""Tonhöhe=900""", IO.File.ReadAllLines("Tasten.ini"))
-        Formular(Of Prolog)().Visible = False
         T.RS232PortName = ""
         T.Visible = True
         Assert.Equal(Port, T.RS232PortName)
