@@ -43,9 +43,6 @@ Public Class Tasten
     Public Sub ExitTasten()
     End Sub
 End Class
-Public Class FarbEinstellung
-    Inherits System.Windows.Forms.Form
-End Class
 Public Class Form3
     Inherits System.Windows.Forms.Form
     Friend WithEvents TextBox1 As New TextBox
