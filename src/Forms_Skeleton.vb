@@ -9,9 +9,6 @@ Public Class Hören_einprägen
     Public Sub StartButtonSelect()
     End Sub
 End Class
-Public Class FarbEinstellung
-    Inherits System.Windows.Forms.Form
-End Class
 Public Class Form3
     Inherits System.Windows.Forms.Form
     Friend WithEvents TextBox1 As New TextBox
