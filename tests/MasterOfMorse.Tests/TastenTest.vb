@@ -135,7 +135,7 @@ Public Class TastenTest
         Assert.Equal(Fortschritt + 1, A.ProgressBar1.Value)
         Assert.Equal("", A.TextBox2.Text)
         Assert.True(A.PictureBox1.Visible)
-        Assert.Equal({"!# f", "!# b"}, GespielteDateien().Where(Function(d) d.StartsWith("!# ")).Take(2))
+        Assert.Equal({"!# f", "!# b"}, GespielteDateien().Where(Function(d) d.StartsWith("!# ")).Take(2).Select(Function(d) d.Substring(0, 4)))
     End Sub
 
     <Fact>
@@ -163,6 +163,31 @@ Public Class TastenTest
                 End Sub))
             Assert.Equal({LeseLabelTexte(50)}, m.Meldungen)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Gehörlesen_spielt_die_Gruppen_im_Tempo_der_Liste_und_verbirgt_sie_bis_CheckBox37()
+        Dim Sichtbar As New List(Of Boolean)
+        Üben(Sub() Im(Sub()
+                          A.RadioButton3.Checked = True
+                          Nur(A.CheckBox20)
+                          A.CheckBox49.Checked = True
+                          A.ListBox1.SelectedItem = "30"
+                          Sichtbar.AddRange({A.Label3.Visible, A.CheckBox37.Visible})
+                          SpurLeeren()
+                          A.Button2.PerformClick()
+                          A.CheckBox37.Checked = True
+                          Sichtbar.Add(A.Label3.Visible)
+                          A.CheckBox37.Checked = False
+                          A.CheckBox49.Checked = False
+                          A.RadioButton1.Checked = True
+                      End Sub))
+        Assert.Equal({False, True, True}, Sichtbar)
+        Dim Spiele = SpurZeilen().Where(Function(z) z(1) = "Play").ToList()
+        Assert.Equal(3, Spiele.Count)
+        Assert.All(Spiele, Sub(z) Assert.StartsWith("!# t", z(2)))
+        ' 15 dits of 60 ms between the characters at the list's first entry (30).
+        Assert.InRange(CDbl(Spiele(1)(0)) - CDbl(Spiele(0)(0)), 900, 1400)
     End Sub
 
     <Fact>
