@@ -1,8 +1,40 @@
+''' <summary>
+''' Keyer test of TasteAnzeige_einprägen (Button7): keys PARIS through the sidetone. Test is set
+''' while it runs, so another click on Button7 does not start it again.
+''' </summary>
 Module TasteKeyerImPC_einprägen
 
     Public Test As Boolean = False
 
     Public Sub KeyerTest()
+        On Error GoTo L0
+        ' PARIS is 50 dits and counts as 5 characters, so at KeyerGeschwindigkeit characters per
+        ' minute a dit lasts 60000 / (KeyerGeschwindigkeit * 10) ms, as in Refferenz (60 gives 100 ms).
+        Dim DitZeit As Double = 6000 / Tasten.KeyerGeschwindigkeit
+        Test = True
+        For Each Zeichen As Char In ".--. .- .-. .. ..."
+            If Zeichen = " " Then
+                Warten(2 * DitZeit)
+            Else
+                TastenSound.Ton_An()
+                Warten(If(Zeichen = "."c, 1, 3) * DitZeit)
+                TastenSound.Ton_AUS()
+                Warten(DitZeit)
+            End If
+        Next
+        Test = False
+        Exit Sub
+L0:
+        Test = False
+        TastenSound.FehlerNachricht("TasteKeyerImPC_einprägen.KeyerTest")
+    End Sub
+
+    Private Sub Warten(ByVal ms As Double)
+        Dim Uhr As Stopwatch = Stopwatch.StartNew
+        Do While Uhr.Elapsed.TotalMilliseconds < ms
+            Application.DoEvents()
+            Threading.Thread.Sleep(1)
+        Loop
     End Sub
 
 End Module
