@@ -111,6 +111,7 @@ Public Class TasteAnzeige_vertiefen
     ''' calls let Prolog appear and this form vanish before Sende.k runs.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        TasteAnzeigeVertiefen_aktiv = False
         TrackBar1.Visible = False
         Tasten.ExitTasten()
         SchreibeINI_Tasten()

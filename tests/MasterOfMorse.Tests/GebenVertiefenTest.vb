@@ -4,6 +4,7 @@ Imports System.Reflection
 Imports System.Threading
 
 Public Class GebenVertiefenTest
+    Implements IDisposable
 
     Private ReadOnly T As Tasten
     Private ReadOnly V As TasteAnzeige_vertiefen
@@ -13,6 +14,11 @@ Public Class GebenVertiefenTest
         T = Formular(Of Tasten)()
         V = Formular(Of TasteAnzeige_vertiefen)()
         AllgemeineDaten.Akt_Geben = "Geben_Vertiefen"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        V.Visible = False
+        AllgemeineDaten.TasteAnzeigeVertiefen_aktiv = False
     End Sub
 
     ''' <summary>
@@ -63,7 +69,6 @@ Public Class GebenVertiefenTest
         Assert.EndsWith(" K + ", V.TextBox1.Text)
         Assert.InRange(CInt(V.Label2.Text), 50, 70)
         Assert.Equal(CInt(V.Label2.Text), T.HandGeschwindigkeit)
-        V.Visible = False
     End Sub
 
     <Fact>
@@ -77,7 +82,6 @@ Public Class GebenVertiefenTest
         Betriebszeichen_klicken()
         Assert.False(AllgemeineDaten.Betriebszeichen_anzeigen)
         Assert.Equal("K + = (", V.TextBox1.Text)
-        V.Visible = False
     End Sub
 
     <Fact>
@@ -97,7 +101,6 @@ Public Class GebenVertiefenTest
         Schieben(V.TrackBar3, -1500)
         Assert.Equal(-1500, T.LautsträrkeTasten)
         Assert.Equal(-1500, TastenSound.dsBuffer.Volume)
-        V.Visible = False
     End Sub
 
     <Fact>
@@ -124,7 +127,6 @@ Public Class GebenVertiefenTest
             Next
             Assert.False(Tinte(CInt(50 + 11 * Höhe), 1000))
         End Using
-        V.Visible = False
     End Sub
 
     <Fact>
@@ -138,6 +140,8 @@ Public Class GebenVertiefenTest
         Assert.Contains("""Tonhöhe=1000""", IO.File.ReadAllLines("Tasten.ini"))
         Assert.True(p.Visible)
         Assert.False(V.Visible)
+        ' Decoding in "Geben einprägen" shows procedural signs again.
+        Assert.False(AllgemeineDaten.TasteAnzeigeVertiefen_aktiv)
         p.Visible = False
     End Sub
 
