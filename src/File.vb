@@ -349,7 +349,7 @@ L0:
     End Function
     ''' <summary>
     ''' Returns the file name without folder and extension, e.g. "C:\Kurs\Lektion1.txt" gives
-    ''' "Lektion1". The name is cut at the last "." and then after the last "\".
+    ''' "Lektion1". The name is cut at the last "." and then after the last "\" or "/".
     ''' </summary>
     Public Function Datei_Ohne_Pfad(ByVal strPfadDateiName As String) As String
         Dim Aktposition As Integer
@@ -364,7 +364,7 @@ L0:
         Dateiname = Mid(strPfadDateiName, 1, Aktposition - 1)
         Aktposition = Len(Dateiname)
         Do While Aktposition >= 1
-            If Mid(Dateiname, Aktposition, 1) = "\" Then
+            If Mid(Dateiname, Aktposition, 1) = "\" Or Mid(Dateiname, Aktposition, 1) = "/" Then
                 Exit Do
             End If
             Aktposition = Aktposition - 1

@@ -51,14 +51,15 @@ Fehler:
     End Sub
 
     ''' <summary>
-    ''' Each run appends to the existing pause arrays, so it must run only once. Add_WaveToArray
-    ''' ties that to Data being Nothing.
+    ''' Builds the pause arrays anew from 4 zero bytes; Add_WaveToArray runs it at the start of each
+    ''' recording (Data Nothing).
     ''' </summary>
     Private Sub PausenArraysFormatieren()
         On Error GoTo Fehler
         'Zeichen Pause erzeugen
         Dim PausenBuffer(3) As Byte
         Dim i, j As Integer
+        ReDim Zeichen_Pause(3), Gruppen_Pause(3)
         PausenBuffer(0) = 0
         PausenBuffer(1) = 0
         PausenBuffer(2) = 0
@@ -186,10 +187,10 @@ Fehler:
         Dim j As Integer
         Dim strPfadPräfix As String = ""
 
-        ' Returns the folder without its trailing backslash, e.g. "C:\a\b.mp3" gives "C:\a".
-        ' Without any backslash, j ends at 0 and Mid with length -1 throws.
+        ' Returns the folder without its trailing "\" or "/", e.g. "C:\a\b.mp3" gives "C:\a".
+        ' Without either, j ends at 0 and Mid with length -1 throws.
         For j = Len(strPfadDateiName) To 1 Step -1
-            If Mid(strPfadDateiName, j, 1) = "\" Then Exit For
+            If Mid(strPfadDateiName, j, 1) = "\" Or Mid(strPfadDateiName, j, 1) = "/" Then Exit For
         Next
         strPfadPräfix = Mid(strPfadDateiName, 1, j - 1)
 
