@@ -350,15 +350,11 @@ Partial Class Hören_einprägen
         '
         'TrackBar1
         '
-        Me.TrackBar1.LargeChange = 500
+        Me.TrackBar1.LargeChange = 2
         Me.TrackBar1.Location = New System.Drawing.Point(10, 25)
-        Me.TrackBar1.Maximum = 0
-        Me.TrackBar1.Minimum = -4000
         Me.TrackBar1.Name = "TrackBar1"
         Me.TrackBar1.Size = New System.Drawing.Size(270, 45)
-        Me.TrackBar1.SmallChange = 100
         Me.TrackBar1.TabIndex = 0
-        Me.TrackBar1.TickFrequency = 500
         '
         'TextBox1
         '
