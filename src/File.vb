@@ -162,7 +162,7 @@ Module File
     End Function
     Public Function ReadSatz(ByVal FileName As String) As String
         ' File number 1 stays open when a line is returned, so the next call fails in FileOpen
-        ' with error 55 and resumes reading at L0 where the last call stopped. Each call thus
+        ' with error 55 (57 under Mono) and resumes reading at L0 where the last call stopped. Each call thus
         ' yields the next usable line.
         On Error GoTo L1
         FileOpen(1, FileName, OpenMode.Input)
@@ -184,7 +184,7 @@ L1:
             FileClose(1)
             Return "EOF"
         End If
-        If Err().Number = 55 Then GoTo L0
+        If Err().Number = 55 Or Err().Number = 57 Then GoTo L0
 
         Prolog.MsgCancel("File.ReadSatz - " & vbCrLf & Err().Number & vbCrLf & Err().Description)
     End Function
