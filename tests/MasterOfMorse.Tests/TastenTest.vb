@@ -28,6 +28,8 @@ Public Class TastenTest
     ''' </summary>
     Private Sub Üben(Ablauf As Action)
         PortWählen()
+        ' Prolog's menu buttons end with Sende.k, which clears a cancel left by an earlier exercise.
+        SoundOfSonder.AbbruchZeiger = False
         Dim Fehler As Exception = Nothing
         Dim Ton = TastenSound.dsBuffer
         Dim Läufer As New Thread(
