@@ -24,7 +24,7 @@ Public Module Programm
 
     Public ReadOnly Property Spur As String
         Get
-            Return IO.Path.Combine(IO.Path.GetTempPath(), "MasterOfMorse-Spur.txt")
+            Return IO.Path.Combine(IO.Path.GetTempPath(), "MasterOfMorse-Spur-" & Process.GetCurrentProcess().Id & ".txt")
         End Get
     End Property
 
