@@ -14,12 +14,12 @@ Module TasteKeyerImPC_einprägen
         Test = True
         For Each Zeichen As Char In ".--. .- .-. .. ..."
             If Zeichen = " " Then
-                Warten(2 * DitZeit)
+                SoundOfSonder._Wait(2 * DitZeit / 1000)
             Else
                 TastenSound.Ton_An()
-                Warten(If(Zeichen = "."c, 1, 3) * DitZeit)
+                SoundOfSonder._Wait(If(Zeichen = "."c, 1, 3) * DitZeit / 1000)
                 TastenSound.Ton_AUS()
-                Warten(DitZeit)
+                SoundOfSonder._Wait(DitZeit / 1000)
             End If
         Next
         Test = False
@@ -27,14 +27,6 @@ Module TasteKeyerImPC_einprägen
 L0:
         Test = False
         TastenSound.FehlerNachricht("TasteKeyerImPC_einprägen.KeyerTest")
-    End Sub
-
-    Private Sub Warten(ByVal ms As Double)
-        Dim Uhr As Stopwatch = Stopwatch.StartNew
-        Do While Uhr.Elapsed.TotalMilliseconds < ms
-            Application.DoEvents()
-            Threading.Thread.Sleep(1)
-        Loop
     End Sub
 
 End Module
