@@ -46,10 +46,6 @@ End Class
 Public Class FarbEinstellung
     Inherits System.Windows.Forms.Form
 End Class
-Public Class Form3
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents TextBox1 As New TextBox
-End Class
 Public Class Form5
     Inherits System.Windows.Forms.Form
     Public Sub ProgressbarTick(ByVal Schritt As Integer)
