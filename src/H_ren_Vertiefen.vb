@@ -254,7 +254,7 @@ Public Class Hören_Vertiefen
                 ' Count line endings. 
                 Dim index As Integer = -1
                 Do
-                    index = Array.IndexOf(buffer, Asc(vbCr), index + 1, bytesRead - index)
+                    index = Array.IndexOf(buffer, CByte(Asc(vbCr)), index + 1, bytesRead - index)
                     If index >= 0 Then
                         lineCount += 1
                     End If

@@ -1,0 +1,149 @@
+Imports System.Reflection
+Imports System.Threading
+
+Public Class HoerenVertiefenTest
+
+    Private Shared ReadOnly H As Hören_Vertiefen
+    ''' <summary>Label1, TextBox1 and TextBox2 (tab-separated) each time TextBox2 shows a text.</summary>
+    Private Shared ReadOnly Gezeigt As New List(Of String)
+    Private Const OK = DialogResult.OK, Ja = DialogResult.Yes, Nein = DialogResult.No, Ende = DialogResult.Cancel
+
+    Shared Sub New()
+        Programm.Vorbereiten()
+        H = Formular(Of Hören_Vertiefen)()
+        AddHandler H.TextBox2.TextChanged, Sub() If H.TextBox2.Text <> "" Then Gezeigt.Add(H.Label1.Text & vbTab & H.TextBox1.Text & vbTab & H.TextBox2.Text)
+    End Sub
+
+    Public Sub New()
+        H.Visible = True
+        Gezeigt.Clear()
+        SpurLeeren()
+    End Sub
+
+    ''' <summary>The files the program's own sound code plays for Spielen (the trace is cleared first).</summary>
+    Private Shared Function Gespielt(Spielen As Action) As List(Of String)
+        SpurLeeren()
+        TonausgabeBeginnen()
+        Spielen()
+        TonausgabeBeenden()
+        Return GespielteDateien()
+    End Function
+
+    Private Shared Function Meldungen(ParamArray Nummern() As Integer) As String()
+        Return Nummern.Select(Function(n) LeseLabelTexte(n)).ToArray()
+    End Function
+
+    ''' <summary>Answers OpenFileDialog11 (Mono's dialog form) from a background thread: opens Name, or cancels for Nothing.</summary>
+    Private Shared Sub DateiWählen(Name As String)
+        Dim d = H.OpenFileDialog11, B = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim Feld = Function(n As String) GetType(FileDialog).GetField(n, B).GetValue(d)
+        Call New Thread(Sub()
+                            Dim f As Form
+                            Do
+                                Thread.Sleep(30)
+                                f = GetType(CommonDialog).GetField("form", B).GetValue(d)
+                            Loop Until f IsNot Nothing AndAlso f.IsHandleCreated AndAlso f.Visible
+                            f.BeginInvoke(Sub()
+                                              If Name IsNot Nothing Then Feld("fileNameComboBox").Text = Name
+                                              Feld(If(Name Is Nothing, "cancelButton", "openSaveButton")).PerformClick()
+                                          End Sub)
+                        End Sub) With {.IsBackground = True}.Start()
+    End Sub
+
+    <Fact>
+    Public Sub Listen_spielen_gezogene_Zeile_zeigen_Lösung_Nein_wiederholt_Ja_zieht_neu()
+        H.ListBox1.SelectedItem = "     60"
+        H.RadioButton2.Checked = True
+        Dim Balken = H.ProgressBar1.Value
+        Using m As New MeldungsBeantworter(OK, Nein, OK, Ja, OK, Ende)
+            H.Button29.PerformClick()
+            Assert.Equal(Meldungen(135, 143, 135, 143, 135, 143), m.Meldungen)
+        End Using
+        Dim Gespielt1 = GespielteDateien()
+        Assert.Equal(3, Gezeigt.Count)
+        Assert.Equal(Gezeigt(0), Gezeigt(1))
+        Assert.Equal((Balken Mod 100) + 1, H.ProgressBar1.Value)
+        Dim Zeilen = IO.File.ReadAllLines("Texte-Amateur/! Q-Gruppen.TXT").Skip(1)
+        Assert.All(Gezeigt, Sub(g) Assert.Contains(g, Zeilen))
+        Assert.NotEmpty(Gespielt1)
+        Assert.Equal(Gespielt(Sub() Gezeigt.ForEach(Sub(g) MorseZeichenErstellen(g.Split(vbTab)(0)))), Gespielt1)
+
+        ' The other lists, each a line and Cancel; while paused Button29 starts nothing.
+        For Each Fall In {(H.RadioButton1, "Abkürzungen", 133), (H.RadioButton4, "RENBENIX - 2 Zeichen", 148), (H.RadioButton9, "RENBENIX - 3 Zeichen", 148),
+                          (H.RadioButton10, "RENBENIX - 4 Zeichen", 148), (H.RadioButton11, "RENBENIX - 5 Zeichen", 148), (H.RadioButton12, "RENBENIX - 6 Zeichen", 148)}
+            Fall.Item1.Checked = True
+            Gezeigt.Clear()
+            Using m As New MeldungsBeantworter(OK, Ende)
+                H.Button28.PerformClick()
+                H.Button29.PerformClick()
+                H.Button28.PerformClick()
+                H.Button29.PerformClick()
+                Assert.Equal(Meldungen(Fall.Item3, 143), m.Meldungen)
+            End Using
+            Assert.Contains(Gezeigt.Single(), IO.File.ReadAllLines("Texte-Amateur/! " & Fall.Item2 & ".TXT").Skip(1))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Hilfe_zeigt_sich_über_dem_Auswahlknopf_und_verschwindet()
+        Dim Maus = Sub(n As String) GetType(Control).GetMethod("OnMouse" & n, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(H.RadioButton2, {EventArgs.Empty})
+        Dim F = Formular(Of Form3)()
+        Maus("Hover")
+        Assert.True(F.Visible)
+        Assert.Equal(vbNewLine & LeseLabelTexte(152), F.TextBox1.Text)
+        Assert.Equal(LeseLabelTexte(210), F.Text)
+        Maus("Leave")
+        Assert.False(F.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Amateurtexte_spielen_und_zeigen_eine_ganze_Datei()
+        H.ListBox1.SelectedItem = "Random"
+        H.RadioButton3.Checked = True
+        Using m As New MeldungsBeantworter(OK, Ende)
+            H.Button29.PerformClick()
+            Assert.Equal(Meldungen(137, 143), m.Meldungen)
+        End Using
+        Dim Gespielt1 = GespielteDateien()
+        Dim Name = Gezeigt(0).Split(vbTab)(2)
+        Assert.Matches("^IXVETRO-[0-5][0-9]$", Name)
+        Dim Text = String.Join(" ", IO.File.ReadAllLines("Texte-Amateur/" & Name & ".txt")) & " "
+        Assert.Equal(vbTab & vbTab & Text, Gezeigt.Last())
+        Assert.NotEmpty(Gespielt1)
+        Assert.Equal(Gespielt(Sub() MorseZeichenErstellen(Text)), Gespielt1)
+    End Sub
+
+    <Fact>
+    Public Sub EigeneTexte_spielt_die_gewählte_Datei_Zeile_für_Zeile()
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), "Eigener Text.txt")
+        Dim Zeilen = {"cq de dl1abc", "Grüße, 73"}
+        IO.File.WriteAllLines(Datei, Zeilen)
+        H.RadioButton13.Checked = True
+        Dim Balken = H.ProgressBar1.Value Mod 99
+        DateiWählen(Datei)
+        H.Button29.PerformClick()
+        Dim Gespielt1 = GespielteDateien()
+        Assert.Equal(IO.Path.GetDirectoryName(Datei), Akt_EigeneTextDatei_Pfad)
+        Assert.Equal("Eigener Text.txt", Akt_EigeneTextDatei_FileName)
+        Assert.Equal(Balken + 2, H.ProgressBar1.Value)
+        Assert.Equal(Gespielt(Sub()
+                                  Sende.k()
+                                  For Each z In Zeilen
+                                      MorseZeichenErstellen(MorseTextBereinigen(z))
+                                  Next
+                              End Sub), Gespielt1)
+
+        ' No file chosen, or a name that is no .txt: a question mark, and the chosen file stays.
+        DateiWählen(Nothing)
+        H.Button29.PerformClick()
+        H.OpenFileDialog11.FileName = IO.Path.ChangeExtension(Datei, "dat")
+        GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(H.OpenFileDialog11, {New ComponentModel.CancelEventArgs})
+        Gespielt1 = GespielteDateien()
+        Assert.Equal("Eigener Text.txt", Akt_EigeneTextDatei_FileName)
+        Assert.Equal(Gespielt(Sub()
+                                  Play("!## FrageZeichen")
+                                  Play("!## FrageZeichen")
+                              End Sub), Gespielt1)
+    End Sub
+
+End Class
