@@ -43,9 +43,6 @@ Public Class Tasten
     Public Sub ExitTasten()
     End Sub
 End Class
-Public Class FarbEinstellung
-    Inherits System.Windows.Forms.Form
-End Class
 Public Class Form5
     Inherits System.Windows.Forms.Form
     Public Sub ProgressbarTick(ByVal Schritt As Integer)
