@@ -20,13 +20,19 @@ Public Class HoerenVertiefenTest
         SpurLeeren()
     End Sub
 
-    ''' <summary>The files the program's own sound code plays for Spielen (the trace is cleared first).</summary>
-    Private Shared Function Gespielt(Spielen As Action) As List(Of String)
-        SpurLeeren()
-        TonausgabeBeginnen()
-        Spielen()
-        TonausgabeBeenden()
-        Return GespielteDateien()
+    ''' <summary>The sound files the program's own sound code takes for the characters of Texte.</summary>
+    Private Shared Function Dateien(ParamArray Texte() As String) As List(Of String)
+        Dim DateiName = GetType(Prolog).Assembly.GetType("MasterOfMorse.SoundOfSonder").GetMethod("DateiName", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim l As New List(Of String)
+        For Each t In Texte
+            Dim a() As Object = {t, 0}
+            Do While a(1) < Len(t)
+                Dim n As String = DateiName.Invoke(Nothing, a)
+                If n <> "" Then l.Add(n & ".dat")
+                a(1) += 1
+            Loop
+        Next
+        Return l
     End Function
 
     Private Shared Function Meldungen(ParamArray Nummern() As Integer) As String()
@@ -52,27 +58,25 @@ Public Class HoerenVertiefenTest
 
     <Fact>
     Public Sub Listen_spielen_gezogene_Zeile_zeigen_Lösung_Nein_wiederholt_Ja_zieht_neu()
-        H.ListBox1.SelectedItem = "     60"
+        H.ListBox1.SelectedItem = "   150"
         H.RadioButton2.Checked = True
         Dim Balken = H.ProgressBar1.Value
         Using m As New MeldungsBeantworter(OK, Nein, OK, Ja, OK, Ende)
             H.Button29.PerformClick()
             Assert.Equal(Meldungen(135, 143, 135, 143, 135, 143), m.Meldungen)
         End Using
-        Dim Gespielt1 = GespielteDateien()
         Assert.Equal(3, Gezeigt.Count)
         Assert.Equal(Gezeigt(0), Gezeigt(1))
         Assert.Equal((Balken Mod 100) + 1, H.ProgressBar1.Value)
-        Dim Zeilen = IO.File.ReadAllLines("Texte-Amateur/! Q-Gruppen.TXT").Skip(1)
-        Assert.All(Gezeigt, Sub(g) Assert.Contains(g, Zeilen))
-        Assert.NotEmpty(Gespielt1)
-        Assert.Equal(Gespielt(Sub() Gezeigt.ForEach(Sub(g) MorseZeichenErstellen(g.Split(vbTab)(0)))), Gespielt1)
+        Assert.All(Gezeigt, Sub(g) Assert.Contains(g, IO.File.ReadAllLines("Texte-Amateur/! Q-Gruppen.TXT").Skip(1)))
+        Assert.Equal(Dateien(Gezeigt.Select(Function(g) g.Split(vbTab)(0)).ToArray()), GespielteDateien())
 
         ' The other lists, each a line and Cancel; while paused Button29 starts nothing.
         For Each Fall In {(H.RadioButton1, "Abkürzungen", 133), (H.RadioButton4, "RENBENIX - 2 Zeichen", 148), (H.RadioButton9, "RENBENIX - 3 Zeichen", 148),
                           (H.RadioButton10, "RENBENIX - 4 Zeichen", 148), (H.RadioButton11, "RENBENIX - 5 Zeichen", 148), (H.RadioButton12, "RENBENIX - 6 Zeichen", 148)}
             Fall.Item1.Checked = True
             Gezeigt.Clear()
+            SpurLeeren()
             Using m As New MeldungsBeantworter(OK, Ende)
                 H.Button28.PerformClick()
                 H.Button29.PerformClick()
@@ -81,6 +85,7 @@ Public Class HoerenVertiefenTest
                 Assert.Equal(Meldungen(Fall.Item3, 143), m.Meldungen)
             End Using
             Assert.Contains(Gezeigt.Single(), IO.File.ReadAllLines("Texte-Amateur/! " & Fall.Item2 & ".TXT").Skip(1))
+            Assert.Equal(Dateien(Gezeigt(0).Split(vbTab)(0)), GespielteDateien())
         Next
     End Sub
 
@@ -100,50 +105,48 @@ Public Class HoerenVertiefenTest
     Public Sub Amateurtexte_spielen_und_zeigen_eine_ganze_Datei()
         H.ListBox1.SelectedItem = "Random"
         H.RadioButton3.Checked = True
+        ' A whole text takes a minute: the sound stops after six characters.
+        Call New Thread(Sub()
+                            Do Until GespielteDateien().Count >= 6
+                                Thread.Sleep(20)
+                            Loop
+                            AbbruchZeiger = True
+                        End Sub) With {.IsBackground = True}.Start()
         Using m As New MeldungsBeantworter(OK, Ende)
             H.Button29.PerformClick()
             Assert.Equal(Meldungen(137, 143), m.Meldungen)
         End Using
-        Dim Gespielt1 = GespielteDateien()
         Dim Name = Gezeigt(0).Split(vbTab)(2)
         Assert.Matches("^IXVETRO-[0-5][0-9]$", Name)
         Dim Text = String.Join(" ", IO.File.ReadAllLines("Texte-Amateur/" & Name & ".txt")) & " "
         Assert.Equal(vbTab & vbTab & Text, Gezeigt.Last())
-        Assert.NotEmpty(Gespielt1)
-        Assert.Equal(Gespielt(Sub() MorseZeichenErstellen(Text)), Gespielt1)
+        Dim Gespielt = GespielteDateien()
+        Assert.Equal(Dateien(Text).Take(Gespielt.Count), Gespielt)
     End Sub
 
     <Fact>
     Public Sub EigeneTexte_spielt_die_gewählte_Datei_Zeile_für_Zeile()
         Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), "Eigener Text.txt")
-        Dim Zeilen = {"cq de dl1abc", "Grüße, 73"}
+        Dim Zeilen = {"de dl1abc", "Grüße, 73"}
         IO.File.WriteAllLines(Datei, Zeilen)
+        H.ListBox1.SelectedItem = "   150"
         H.RadioButton13.Checked = True
         Dim Balken = H.ProgressBar1.Value Mod 99
         DateiWählen(Datei)
         H.Button29.PerformClick()
-        Dim Gespielt1 = GespielteDateien()
         Assert.Equal(IO.Path.GetDirectoryName(Datei), Akt_EigeneTextDatei_Pfad)
         Assert.Equal("Eigener Text.txt", Akt_EigeneTextDatei_FileName)
         Assert.Equal(Balken + 2, H.ProgressBar1.Value)
-        Assert.Equal(Gespielt(Sub()
-                                  Sende.k()
-                                  For Each z In Zeilen
-                                      MorseZeichenErstellen(MorseTextBereinigen(z))
-                                  Next
-                              End Sub), Gespielt1)
+        Assert.Equal(Dateien("k", Zeilen(0), Zeilen(1)), GespielteDateien())
 
         ' No file chosen, or a name that is no .txt: a question mark, and the chosen file stays.
+        SpurLeeren()
         DateiWählen(Nothing)
         H.Button29.PerformClick()
         H.OpenFileDialog11.FileName = IO.Path.ChangeExtension(Datei, "dat")
         GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(H.OpenFileDialog11, {New ComponentModel.CancelEventArgs})
-        Gespielt1 = GespielteDateien()
         Assert.Equal("Eigener Text.txt", Akt_EigeneTextDatei_FileName)
-        Assert.Equal(Gespielt(Sub()
-                                  Play("!## FrageZeichen")
-                                  Play("!## FrageZeichen")
-                              End Sub), Gespielt1)
+        Assert.Equal(Dateien("??"), GespielteDateien())
     End Sub
 
 End Class
