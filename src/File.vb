@@ -162,7 +162,7 @@ Module File
     End Function
     Public Function ReadSatz(ByVal FileName As String) As String
         ' File number 1 stays open when a line is returned, so the next call fails in FileOpen
-        ' with error 55 and resumes reading at L0 where the last call stopped. Each call thus
+        ' with error 55 (57 under Mono) and resumes reading at L0 where the last call stopped. Each call thus
         ' yields the next usable line.
         On Error GoTo L1
         FileOpen(1, FileName, OpenMode.Input)
@@ -184,7 +184,7 @@ L1:
             FileClose(1)
             Return "EOF"
         End If
-        If Err().Number = 55 Then GoTo L0
+        If Err().Number = 55 Or Err().Number = 57 Then GoTo L0
 
         Prolog.MsgCancel("File.ReadSatz - " & vbCrLf & Err().Number & vbCrLf & Err().Description)
     End Function
@@ -349,7 +349,7 @@ L0:
     End Function
     ''' <summary>
     ''' Returns the file name without folder and extension, e.g. "C:\Kurs\Lektion1.txt" gives
-    ''' "Lektion1". The name is cut at the last "." and then after the last "\".
+    ''' "Lektion1". The name is cut at the last "." and then after the last "\" or "/".
     ''' </summary>
     Public Function Datei_Ohne_Pfad(ByVal strPfadDateiName As String) As String
         Dim Aktposition As Integer
@@ -364,7 +364,7 @@ L0:
         Dateiname = Mid(strPfadDateiName, 1, Aktposition - 1)
         Aktposition = Len(Dateiname)
         Do While Aktposition >= 1
-            If Mid(Dateiname, Aktposition, 1) = "\" Then
+            If Mid(Dateiname, Aktposition, 1) = "\" Or Mid(Dateiname, Aktposition, 1) = "/" Then
                 Exit Do
             End If
             Aktposition = Aktposition - 1
