@@ -4,8 +4,6 @@
 ' for its length in real time. Nothing is heard. When the environment variable MOM_SOUND_TRACE names
 ' a file, every Play and Stop appends one line to it:
 '   <milliseconds>\tPlay|Stop\t<source file name, or "tone">\t<volume>
-Imports System.IO
-Imports System.Diagnostics
 
 Namespace Microsoft.DirectX.DirectSound
 

@@ -1,7 +1,5 @@
 ' Keying practice "Geben vertiefen" and the keyer test, with the Morse key stand-in
 ' (stubs/morsetaste: LD_PRELOAD, MOM_TASTE and MOM_TASTE_PORT set for the test host).
-Imports System.Reflection
-Imports System.Threading
 
 Public Class GebenVertiefenTest
     Implements IDisposable

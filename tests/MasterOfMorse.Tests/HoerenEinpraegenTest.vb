@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
-
 Public Class HoerenEinpraegenTest
     Implements IDisposable
 
@@ -19,41 +16,6 @@ Public Class HoerenEinpraegenTest
         F.CheckBox2.Checked = False
         F.Hide()
     End Sub
-
-    ''' <summary>Answers the program's file dialogs (Mono's FileDialog form) with the given file, from a background thread.</summary>
-    Private Class DateiDialog
-        Implements IDisposable
-        Private Ende As Boolean
-        Private ReadOnly Läufer As Thread
-
-        Public Sub New(Datei As String)
-            Läufer = New Thread(
-                Sub()
-                    Do Until Ende
-                        Thread.Sleep(50)
-                        Try
-                            For Each Fenster In Application.OpenForms.Cast(Of Form)().ToArray()
-                                If Fenster.GetType().Name <> "DialogForm" OrElse Not Fenster.Visible Then Continue For
-                                Dim d = Fenster.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Fenster)
-                                Dim Feld = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
-                                Fenster.Invoke(Sub()
-                                             CType(Feld("fileNameComboBox"), ComboBox).Text = Datei
-                                             CType(Feld("openSaveButton"), Button).PerformClick()
-                                         End Sub)
-                                Do While Fenster.Visible : Thread.Sleep(20) : Loop
-                            Next
-                        Catch
-                        End Try
-                    Loop
-                End Sub) With {.IsBackground = True}
-            Läufer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ende = True
-            Läufer.Join()
-        End Sub
-    End Class
 
     <Fact>
     Public Sub Lektion_waehlen_und_Start_spielt_die_Gruppen_aus_ihren_Zeichen()

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
-
 Public Class HoerenVertiefenTest
 
     Private Shared ReadOnly H As Hören_Vertiefen
@@ -38,23 +35,6 @@ Public Class HoerenVertiefenTest
     Private Shared Function Meldungen(ParamArray Nummern() As Integer) As String()
         Return Nummern.Select(Function(n) LeseLabelTexte(n)).ToArray()
     End Function
-
-    ''' <summary>Answers OpenFileDialog11 (Mono's dialog form) from a background thread: opens Name, or cancels for Nothing.</summary>
-    Private Shared Sub DateiWählen(Name As String)
-        Dim d = H.OpenFileDialog11, B = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim Feld = Function(n As String) GetType(FileDialog).GetField(n, B).GetValue(d)
-        Call New Thread(Sub()
-                            Dim f As Form
-                            Do
-                                Thread.Sleep(30)
-                                f = GetType(CommonDialog).GetField("form", B).GetValue(d)
-                            Loop Until f IsNot Nothing AndAlso f.IsHandleCreated AndAlso f.Visible
-                            f.BeginInvoke(Sub()
-                                              If Name IsNot Nothing Then Feld("fileNameComboBox").Text = Name
-                                              Feld(If(Name Is Nothing, "cancelButton", "openSaveButton")).PerformClick()
-                                          End Sub)
-                        End Sub) With {.IsBackground = True}.Start()
-    End Sub
 
     <Fact>
     Public Sub Listen_spielen_gezogene_Zeile_zeigen_Lösung_Nein_wiederholt_Ja_zieht_neu()
@@ -132,8 +112,9 @@ Public Class HoerenVertiefenTest
         H.ListBox1.SelectedItem = "   150"
         H.RadioButton13.Checked = True
         Dim Balken = H.ProgressBar1.Value Mod 99
-        DateiWählen(Datei)
-        H.Button29.PerformClick()
+        Using New DateiDialog(Datei)
+            H.Button29.PerformClick()
+        End Using
         Assert.Equal(IO.Path.GetDirectoryName(Datei), Akt_EigeneTextDatei_Pfad)
         Assert.Equal("Eigener Text.txt", Akt_EigeneTextDatei_FileName)
         Assert.Equal(Balken + 2, H.ProgressBar1.Value)
@@ -141,8 +122,9 @@ Public Class HoerenVertiefenTest
 
         ' No file chosen, or a name that is no .txt: a question mark, and the chosen file stays.
         SpurLeeren()
-        DateiWählen(Nothing)
-        H.Button29.PerformClick()
+        Using New DateiDialog(Nothing)
+            H.Button29.PerformClick()
+        End Using
         H.OpenFileDialog11.FileName = IO.Path.ChangeExtension(Datei, "dat")
         GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(H.OpenFileDialog11, {New ComponentModel.CancelEventArgs})
         Assert.Equal("Eigener Text.txt", Akt_EigeneTextDatei_FileName)

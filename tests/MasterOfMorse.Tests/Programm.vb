@@ -1,6 +1,4 @@
 ' Test helpers: the program folder, the sound stand-in's trace and the program's message boxes.
-Imports System.Reflection
-Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -96,6 +94,41 @@ Public Module Programm
                     End If
                 Next
             Loop
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Ende = True
+            Läufer.Join()
+        End Sub
+    End Class
+
+    ''' <summary>Answers the program's file dialogs (Mono's FileDialog form) from a background thread: opens or saves Datei, or cancels for Nothing.</summary>
+    Public Class DateiDialog
+        Implements IDisposable
+        Private Ende As Boolean
+        Private ReadOnly Läufer As Thread
+
+        Public Sub New(Datei As String)
+            Läufer = New Thread(
+                Sub()
+                    Do Until Ende
+                        Thread.Sleep(50)
+                        Try
+                            For Each Fenster In Application.OpenForms.Cast(Of Form)().ToArray()
+                                If Fenster.GetType().Name <> "DialogForm" OrElse Not Fenster.Visible Then Continue For
+                                Dim d = Fenster.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Fenster)
+                                Dim Feld = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                                Fenster.Invoke(Sub()
+                                             If Datei IsNot Nothing Then CType(Feld("fileNameComboBox"), ComboBox).Text = Datei
+                                             CType(Feld(If(Datei Is Nothing, "cancelButton", "openSaveButton")), Button).PerformClick()
+                                         End Sub)
+                                Do While Fenster.Visible : Thread.Sleep(20) : Loop
+                            Next
+                        Catch
+                        End Try
+                    Loop
+                End Sub) With {.IsBackground = True}
+            Läufer.Start()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
-
 Public Class PrologTest
 
     Public Sub New()

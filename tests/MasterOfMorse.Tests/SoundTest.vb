@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class SoundTest
 
     Public Sub New()

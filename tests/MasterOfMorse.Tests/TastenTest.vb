@@ -1,7 +1,5 @@
 ' Keying practice "Geben einprägen" through the form Tasten and the Morse key stand-in
 ' (stubs/morsetaste: LD_PRELOAD, MOM_TASTE and MOM_TASTE_PORT set for the test host).
-Imports System.Reflection
-Imports System.Threading
 
 Public Class TastenTest
 
