@@ -81,6 +81,15 @@ Public Class HoerenEinpraegenTest
             Dim Ist = (New IO.FileInfo(Wav).Length - 44) \ 4
             Assert.Equal(Soll, Ist)
         Next
+        ' Zurück ends the recording: the menu's k is played again.
+        Dim p = Formular(Of Prolog)()
+        ' Prolog's Load runs the integrity check: unhooked before Prolog is first shown.
+        p.GetType().GetEvent("Load").RemoveEventHandler(p, [Delegate].CreateDelegate(GetType(EventHandler), p, "Prolog_Load"))
+        F.Button0.PerformClick()
+        SpurLeeren()
+        p.Button_Hören_Lernen.PerformClick()
+        Assert.Equal({"!# k.dat"}, GespielteDateien())
+        Assert.False(F.CheckBox2.Checked)
     End Sub
 
 End Class
