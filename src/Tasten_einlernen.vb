@@ -519,7 +519,7 @@ Error_AnKlicken:
         If CheckBox27.Checked Or CheckBox28.Checked Or CheckBox29.Checked Or CheckBox30.Checked Or CheckBox31.Checked Or _
             CheckBox32.Checked Or CheckBox33.Checked Or CheckBox34.Checked Or CheckBox35.Checked Or CheckBox36.Checked Or _
             CheckBox61.Checked Or CheckBox50.Checked Or CheckBox59.Checked Or CheckBox55.Checked Or CheckBox53.Checked Or _
-            CheckBox56.Checked Or CheckBox52.Checked Or CheckBox62.Checked Or CheckBox54.Checked Or CheckBox38.Checked Then
+            CheckBox56.Checked Or CheckBox52.Checked Or CheckBox62.Checked Or CheckBox54.Checked Or CheckBox38.Checked Or CheckBox57.Checked Or CheckBox60.Checked Then
             Return True
 
         Else
@@ -535,7 +535,7 @@ Error_AnKlicken:
             CheckBox6.Checked Or CheckBox7.Checked Or CheckBox8.Checked Or CheckBox9.Checked Or CheckBox10.Checked Or _
             CheckBox11.Checked Or CheckBox12.Checked Or CheckBox13.Checked Or CheckBox14.Checked Or CheckBox15.Checked Or _
             CheckBox16.Checked Or CheckBox17.Checked Or CheckBox18.Checked Or CheckBox19.Checked Or CheckBox20.Checked Or _
-            CheckBox21.Checked Or CheckBox22.Checked Or CheckBox23.Checked Or CheckBox24.Checked Or _
+            CheckBox21.Checked Or CheckBox22.Checked Or CheckBox23.Checked Or CheckBox24.Checked Or CheckBox25.Checked Or _
             CheckBox26.Checked Or CheckBox39.Checked Or CheckBox40.Checked Or CheckBox41.Checked Or _
             CheckBox80.Checked Or CheckBox81.Checked Or CheckBox82.Checked Or CheckBox83.Checked Or CheckBox85.Checked Or _
             CheckBox86.Checked Or CheckBox94.Checked Or _

@@ -154,7 +154,10 @@ Public Class TastenTest
                     GruppenAus("234")
                     Assert.Empty(m.Meldungen)
                     A.Button6.PerformClick()
+                    A.CheckBox25.Checked = True
+                    Assert.Equal("YYYYY * YYYYY * YYYYY * ", A.Label3.Text)
                     A.CheckBox1.Checked = True
+                    A.CheckBox25.Checked = False
                     Assert.Equal("AAAAA * AAAAA * AAAAA * ", A.Label3.Text)
                     A.Button5.PerformClick()
                     GruppenAus("AØ123456789")
