@@ -749,7 +749,7 @@ Partial Class TasteAnzeige_einprägen
         'ListBox1
         '
         Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.Items.AddRange(New Object() {"30", "33", "35", "38", "40", "43", "45", "50", "55", "60", "70", "80", "90 ", "100"})
+        Me.ListBox1.Items.AddRange(New Object() {"30", "33", "35", "38", "40", "43", "45", "50", "55", "60", "70", "80", "90", "100"})
         Me.ListBox1.Location = New System.Drawing.Point(113, 13)
         Me.ListBox1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.ListBox1.Name = "ListBox1"
