@@ -129,9 +129,7 @@ Public Class GebenVertiefenTest
 
     <Fact>
     Public Sub Button1_speichert_Tasten_ini_und_zeigt_Prolog()
-        Dim p = Formular(Of Prolog)()
-        ' Prolog's Load runs the integrity check: unhooked before Prolog is first shown.
-        p.GetType().GetEvent("Load").RemoveEventHandler(p, [Delegate].CreateDelegate(GetType(EventHandler), p, "Prolog_Load"))
+        Dim p = PrologOhneLoad()
         V.Visible = True
         Schieben(V.TrackBar2, 1000)
         V.Button1.PerformClick()

@@ -82,9 +82,7 @@ Public Class HoerenEinpraegenTest
             Assert.Equal(Soll, Ist)
         Next
         ' Zurück ends the recording: the menu's k is played again.
-        Dim p = Formular(Of Prolog)()
-        ' Prolog's Load runs the integrity check: unhooked before Prolog is first shown.
-        p.GetType().GetEvent("Load").RemoveEventHandler(p, [Delegate].CreateDelegate(GetType(EventHandler), p, "Prolog_Load"))
+        Dim p = PrologOhneLoad()
         F.Button0.PerformClick()
         SpurLeeren()
         p.Button_Hören_Lernen.PerformClick()

@@ -54,6 +54,16 @@ Public Module Programm
     End Function
 
     ''' <summary>
+    ''' Prolog's default instance with its Load unhooked: Load runs the integrity check, so this
+    ''' comes before Prolog is first shown.
+    ''' </summary>
+    Public Function PrologOhneLoad() As Prolog
+        Dim p = Formular(Of Prolog)()
+        p.GetType().GetEvent("Load").RemoveEventHandler(p, [Delegate].CreateDelegate(GetType(EventHandler), p, "Prolog_Load"))
+        Return p
+    End Function
+
+    ''' <summary>
     ''' Answers the program's message boxes while it runs: each box that shows is answered with the
     ''' next of the given results (OK once they are used up), and its text is kept in Meldungen.
     ''' </summary>

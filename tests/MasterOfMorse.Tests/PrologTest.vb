@@ -66,9 +66,7 @@ Public Class PrologTest
 
     <Fact>
     Public Sub FarbEinstellung_speichert_Farbe_und_Prolog_liest_sie()
-        Dim p = Formular(Of Prolog)()
-        ' Prolog's Load runs the integrity check: unhooked before Prolog is first shown.
-        p.GetType().GetEvent("Load").RemoveEventHandler(p, [Delegate].CreateDelegate(GetType(EventHandler), p, "Prolog_Load"))
+        Dim p = PrologOhneLoad()
         Dim f = Formular(Of FarbEinstellung)()
         f.Visible = True
         Assert.Equal(File.LeseLabelTexte(201), f.Button1.Text)
