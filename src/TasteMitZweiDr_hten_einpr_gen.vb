@@ -12,8 +12,8 @@ Module TasteMitZweiDrähten_einprägen
 
     Dim letztesBit As String = ""
     ''' <summary>
-    ''' Starts at 0, so the first element after start always falls outside the ±39% band and is
-    ''' decoded as a dah.
+    ''' 0 until the first element after start, which Zeichen_Ermitteln compares with a dit at the
+    ''' stored hand speed instead.
     ''' </summary>
     Dim letzteZeit As Double = 0
 
@@ -204,6 +204,8 @@ PROC_ERR:
         ' Times under 20 (2 ms) are ignored without updating letzteZeit, so short blips do not
         ' shift the comparison.
         If aktZeit < 20 Then Exit Sub
+        ' The first element: a dit at the stored hand speed (60000 / 60 = 1000) as the previous one.
+        If letzteZeit = 0 Then letzteZeit = 60000 / Tasten.HandGeschwindigkeit : letztesBit = "Dit"
         ' A time within ±39% of the previous one repeats the previous element type; otherwise,
         ' longer means dah and shorter means dit.
         If aktZeit + Prozent(aktZeit) > letzteZeit And aktZeit - Prozent(aktZeit) < letzteZeit Then
@@ -257,12 +259,13 @@ PROC_ERR:
                 If Tasten.SerialPort1.CtsHolding Or Tasten.SerialPort1.DsrHolding Then
                     ' The start and stop calls are guarded, so repeated polls while the key is
                     ' held do not restart the timers.
-                    Halte_Timer_Start() : Pause_Timer_Stop() : Pausen_Zeiger = False : Super_Pausen_Zeiger = False
+                    Halte_Timer_Start() : Pause_Timer_Stop() : Pausen_Zeiger = False
                     TastenSound.Ton_An()
-                    If Pause_Zeit > 5 Then Pause_Ermitteln(Pause_Zeit)
+                    ' A pause that IstPauseZuLang already closed as a word gap is not decoded again.
+                    If Pause_Zeit > 5 And Not Super_Pausen_Zeiger Then Pause_Ermitteln(Pause_Zeit)
                     ' Reset so later polls while the key is still down do not decode the same
                     ' pause again.
-                    Pause_Zeit = 0
+                    Pause_Zeit = 0 : Super_Pausen_Zeiger = False
                 Else
                     Halte_Timer_Stop() : Pause_Timer_Start() : TastenSound.Ton_AUS() : Pausen_Zeiger = True
                     Zeichen_Ermitteln(Halte_Zeit)
