@@ -33,16 +33,17 @@ Module TastenSound
 
         wvFormat.FormatTag = 1
         wvFormat.BitsPerSample = 16
-        wvFormat.Channels = 2
+        ' The samples below are one mono stream.
+        wvFormat.Channels = 1
         wvFormat.SamplesPerSecond = 44100
-        ' Stereo 16 bit gives 2 * 16 / 8 = 4 bytes per frame and 44100 * 4 = 176400 bytes per
+        ' Mono 16 bit gives 1 * 16 / 8 = 2 bytes per frame and 44100 * 2 = 88200 bytes per
         ' second.
         wvFormat.BlockAlign = CShort(CShort(wvFormat.Channels * wvFormat.BitsPerSample) / 8)
         wvFormat.AverageBytesPerSecond = wvFormat.SamplesPerSecond * wvFormat.BlockAlign
 
         Beschreibung = New Microsoft.DirectX.DirectSound.BufferDescription(wvFormat)
 
-        ' BufferBytes counts bytes, so 44100 bytes hold 11025 four-byte frames.
+        ' BufferBytes counts bytes, so 44100 bytes hold 22050 two-byte frames: half a second.
         Beschreibung.BufferBytes = wvFormat.SamplesPerSecond
 
         Beschreibung.Flags = 0
