@@ -117,6 +117,25 @@ Public Class TastenTest
     End Sub
 
     <Fact>
+    Public Sub Erster_Punkt_nach_dem_Start_ist_ein_E_und_eine_lange_Pause_eine_Wortlücke()
+        ' As at program start: no element keyed yet, the stored hand speed 60.
+        Dim Modul = GetType(Tasten).Assembly.GetType("MasterOfMorse.TasteMitZweiDrähten_einprägen")
+        Modul.GetField("letzteZeit", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, 0.0)
+        Modul.GetField("letztesBit", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, "")
+        T.HandGeschwindigkeit = 60
+        Üben(Sub()
+                 Im(Sub()
+                        A.TextBox2.Text = ""
+                        AllgemeineDaten.Grafik_Zeile.Text = ""
+                    End Sub)
+                 Geben(".")
+                 Geben(".")
+             End Sub)
+        Assert.Equal("E * E * ", A.TextBox2.Text)
+        Assert.Equal("● ; ● ; ", AllgemeineDaten.Grafik_Zeile.Text)
+    End Sub
+
+    <Fact>
     Public Sub Richtig_gegebene_Gruppe_zählt_spielt_fb_und_zeigt_Eule()
         Dim Zähler, Fortschritt As Integer
         Üben(Sub()
@@ -209,9 +228,11 @@ Public Class TastenTest
         Assert.Equal(1000, T.Tonhöhe)
         Assert.Equal(-1000, T.LautsträrkeTasten)
         Assert.NotSame(Töne(0), Töne(1))
-        ' Half a second of samples crosses zero twice per period.
-        Dim Wechsel = Enumerable.Range(1, 22049).Count(Function(i) Math.Sign(CInt(TastenSound.HilfsBuffer(i))) <> Math.Sign(CInt(TastenSound.HilfsBuffer(i - 1))))
-        Assert.InRange(Wechsel, 950, 1050)
+        ' One channel of the samples, as the buffer's format plays them, crosses zero twice per period.
+        Dim Kanäle As Integer = TastenSound.wvFormat.Channels
+        Dim Bilder = 22050 \ Kanäle
+        Dim Wechsel = Enumerable.Range(1, Bilder - 1).Count(Function(i) Math.Sign(CInt(TastenSound.HilfsBuffer(i * Kanäle))) <> Math.Sign(CInt(TastenSound.HilfsBuffer((i - 1) * Kanäle))))
+        Assert.InRange(Wechsel / 2 / (Bilder / TastenSound.wvFormat.SamplesPerSecond), 950, 1050)
         Dim Ton = SpurZeilen().Where(Function(z) z(2) = "tone").ToList()
         Assert.Equal({"Play", "Stop"}, Ton.Select(Function(z) z(1)))
         Assert.InRange(CDbl(Ton(1)(0)) - CDbl(Ton(0)(0)), 280, 340)
