@@ -293,7 +293,7 @@ L0:
         Dim z As Integer = Zufallsgenerator.Next(1, Zeilen)
         Count = 0 : Quote = ""
         ' File number 2 is also used by the other readers in this class; it is closed again before
-        ' this function returns normally.
+        ' this function returns, after an error too.
         FileOpen(2, Pfad, OpenMode.Input)
         While Not EOF(2) And Not (Count = z)
             Count = Count + 1
@@ -304,6 +304,7 @@ L0:
         Return Quote
 
 L0:
+        FileClose(2)
         Prolog.MsgInfo("Hören_Vertiefen.ZufallSatzAbkürzungenLaden", 999)
     End Function
 
@@ -319,6 +320,7 @@ L0:
         Return Quote
 
 L0:
+        FileClose(2)
         Prolog.MsgInfo("Hören_Vertiefen.ZufallSatzAmateurtextLaden", 999)
     End Function
 
@@ -372,7 +374,8 @@ L0:
                 Exit Sub
             End If
             If satz(iPos) = vbTab Or iPos = Len(satz) - 1 Then
-                txt = Mid(satz, iStart, iPos)
+                ' Without a tab the last character is keyed too.
+                txt = Mid(satz, iStart, If(satz(iPos) = vbTab, iPos, iPos + 1))
                 iStart = iPos + 2
                 Exit For
             End If
@@ -528,6 +531,8 @@ L0:
             Laenge = Len(OpenFileDialog11.FileName) - Len(OpenFileDialog11.SafeFileName) - 1
             Akt_EigeneTextDatei_Pfad = Mid(OpenFileDialog11.FileName, 1, Laenge)
         Else
+            ' The dialog stays open, so no other file is read.
+            e.Cancel = True
             Play("!## FrageZeichen")
         End If
     End Sub

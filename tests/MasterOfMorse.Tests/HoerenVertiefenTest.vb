@@ -70,6 +70,17 @@ Public Class HoerenVertiefenTest
     End Sub
 
     <Fact>
+    Public Sub Liste_mit_einer_Zeile_meldet_den_Lesefehler_und_die_nächste_Liste_liest_sich()
+        IO.File.WriteAllText("Texte-Amateur/! Eine Zeile.TXT", "QRL" & vbCrLf)
+        Using m As New MeldungsBeantworter()
+            Assert.Null(H.ZufallSatzAbkürzungenLaden("Eine Zeile"))
+            Assert.Contains(H.ZufallSatzAbkürzungenLaden("Q-Gruppen"), IO.File.ReadAllLines("Texte-Amateur/! Q-Gruppen.TXT"))
+            Assert.Single(m.Meldungen)
+        End Using
+        IO.File.Delete("Texte-Amateur/! Eine Zeile.TXT")
+    End Sub
+
+    <Fact>
     Public Sub Hilfe_zeigt_sich_über_dem_Auswahlknopf_und_verschwindet()
         Dim Maus = Sub(n As String) GetType(Control).GetMethod("OnMouse" & n, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(H.RadioButton2, {EventArgs.Empty})
         Dim F = Formular(Of Form3)()
