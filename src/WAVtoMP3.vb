@@ -27,9 +27,10 @@ Module WAVtoMP3
 
     ''' <summary>
     ''' Application.Exit only asks the message loops to close. Control returns to the caller, whose
-    ''' handler then leaves its routine.
+    ''' handler then leaves its routine; AbbruchZeiger ends the recording, so no MP3 is made of it.
     ''' </summary>
     Public Sub FehlerNachricht(ByVal Routine As String)
+        SoundOfSonder.AbbruchZeiger = True
         MsgBox("Modul: WAVEtoMP3 Routine: " & Routine & ControlChars.CrLf _
                & Err.Number.ToString _
                & "   -   " & Err.Description.ToString _
@@ -101,6 +102,7 @@ Fehler:
         Form5.ProgressbarTick(1)
         Exit Sub
 Fehler:
+        If fs IsNot Nothing Then fs.Close()
         FehlerNachricht("ErsteWavToArray")
     End Sub
 
@@ -120,6 +122,7 @@ Fehler:
         Form5.ProgressbarTick(1)
         Exit Sub
 Fehler:
+        If fs IsNot Nothing Then fs.Close()
         FehlerNachricht("WeiterWaveToArray")
     End Sub
 
@@ -321,7 +324,7 @@ Fehler:
         Data(6) = Wert(2)
         Data(7) = Wert(3)
 
-        Value = Data.Length - 44
+        Value = Data.Length - 46
         Wert = BitConverter.GetBytes(Value)
         Data(42) = Wert(0)
         Data(43) = Wert(1)
@@ -342,7 +345,7 @@ Fehler:
     End Function
 
     ''' <summary>
-    ''' Blocks until LAME exits and returns its exit code.
+    ''' Blocks until LAME exits and returns its exit code, or -1 if it cannot be started.
     ''' </summary>
     Private Function RunLame(ByVal arg As String, ByRef OutResult As String, ByRef ErrResult As String) As Integer
         On Error GoTo Fehler
@@ -369,6 +372,7 @@ Fehler:
         Exit Function
 Fehler:
         FehlerNachricht("RunLame")
+        RunLame = -1
     End Function
 
     Public Sub DateiLöschen(ByVal Datei As String)
