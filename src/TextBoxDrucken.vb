@@ -29,8 +29,11 @@ Public Class TextBoxDrucken
 
         Dim Rect As New Rectangle(leftMargin, topMargin, 0, 0)
 
-        Dim drawfont As New System.Drawing.Font(TextBox.Font.ToString, TextBox.Font.Size, TextBox.Font.Style)
-        Dim drawbrush As New System.Drawing.SolidBrush(TextBox.ForeColor)
+        Dim drawfont As New System.Drawing.Font(Font, FontSize, FontStyle)
+        Dim drawbrush As Brush = ForeColor
+        ' A lone space measures zero width unless trailing spaces are measured.
+        Dim MessFormat As StringFormat = CType(StringFormat.GenericTypographic().Clone(), StringFormat)
+        MessFormat.FormatFlags = MessFormat.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
 
         If Not IsPrinting Then
 
@@ -56,14 +59,15 @@ Public Class TextBoxDrucken
         If IsPrinting Then
             For lop As Integer = PosInStr To Coll.Count - 1
                 Dim sNextChar As String = Coll.Item(lop).ToString
-                Dim size As System.Drawing.SizeF = e.Graphics.MeasureString(sNextChar, drawfont, 8, StringFormat.GenericTypographic())
+                Dim size As System.Drawing.SizeF = e.Graphics.MeasureString(sNextChar, drawfont, 8, MessFormat)
                 Rect.Width = size.Width
-                e.Graphics.DrawString(sNextChar, drawfont, drawbrush, Rect.X, Rect.Y)
+                ' A line break is not drawn: vbLf starts a new line, vbCr is skipped.
+                If sNextChar <> vbCr And sNextChar <> vbLf Then e.Graphics.DrawString(sNextChar, drawfont, drawbrush, Rect.X, Rect.Y)
 
 
-                If Rect.X + size.Width < rightSpot Then
+                If Rect.X + size.Width < rightSpot And sNextChar <> vbLf Then
                     Rect.X += size.Width
-                ElseIf Rect.X + size.Width >= rightSpot Then
+                ElseIf Rect.X + size.Width >= rightSpot Or sNextChar = vbLf Then
                     Rect.X = leftMargin
                     Rect.Y += size.Height
                 End If
@@ -86,6 +90,7 @@ Public Class TextBoxDrucken
 
             Next lop
         End If
+        drawfont.Dispose() : MessFormat.Dispose()
 
     End Sub
 

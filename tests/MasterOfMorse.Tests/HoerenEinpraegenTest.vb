@@ -56,6 +56,36 @@ Public Class HoerenEinpraegenTest
     End Sub
 
     ''' <summary>
+    ''' The print preview of TextBox1 in its own font: a blank is as wide as a character, and a
+    ''' line break starts a new line. With a monospaced font, "l l l" spans as far as "WWWWW".
+    ''' </summary>
+    <Fact>
+    Public Sub Drucken_setzt_Zeichen_Leerzeichen_und_Zeilen_in_der_Schrift_des_Textfelds()
+        Dim Schrift = F.TextBox1.Font
+        F.TextBox1.Font = New Font("DejaVu Sans Mono", 20)
+        F.TextBox1.Text = "l l l" & vbCrLf & "WWWWW"
+        Dim Vorschau As New Printing.PreviewPrintController
+        F.PrintDocument1.PrintController = Vorschau
+        F.PrintDocument1.Print()
+        F.TextBox1.Font = Schrift
+        Dim Seite As New Bitmap(Vorschau.GetPreviewPageInfo()(0).Image)
+        ' Each run of inked pixel rows is a line: its first and last inked column.
+        Dim Zeilen As New List(Of (Links As Integer, Rechts As Integer))
+        Dim Links = Integer.MaxValue, Rechts = -1
+        For y = 0 To Seite.Height - 1
+            Dim Spalten = Enumerable.Range(0, Seite.Width).Where(Function(x) Seite.GetPixel(x, y).GetBrightness() < 0.5).ToList()
+            If Spalten.Count > 0 Then
+                Links = Math.Min(Links, Spalten.First()) : Rechts = Math.Max(Rechts, Spalten.Last())
+            ElseIf Rechts >= 0 Then
+                Zeilen.Add((Links, Rechts)) : Links = Integer.MaxValue : Rechts = -1
+            End If
+        Next
+        Assert.Equal(2, Zeilen.Count)
+        Assert.InRange(Zeilen(0).Links - Zeilen(1).Links, -5, 5)
+        Assert.InRange(Zeilen(0).Rechts - Zeilen(0).Links, (Zeilen(1).Rechts - Zeilen(1).Links) * 0.85, (Zeilen(1).Rechts - Zeilen(1).Links) * 1.05)
+    End Sub
+
+    ''' <summary>
     ''' Two exports in one run: each MP3, decoded, is as long as the played sound files plus the
     ''' pauses WAVtoMP3 adds (PunktAbstand × 2654 frames after each character, × 6366 at a blank).
     ''' </summary>
@@ -88,6 +118,32 @@ Public Class HoerenEinpraegenTest
         p.Button_Hören_Lernen.PerformClick()
         Assert.Equal({"!# k.dat"}, GespielteDateien())
         Assert.False(F.CheckBox2.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' The error message ends with Application.Exit, which would close the test's forms: the forms
+    ''' open then refuse that close.
+    ''' </summary>
+    <Fact>
+    Public Sub MP3_Export_ohne_Encoder_meldet_den_Fehler_und_behaelt_die_WAV_Datei()
+        SoundOfSonder.LektionLaden("LernFolgen/Lektion 6.txt")
+        F.CheckBox2.Checked = True
+        Dim Mp3 = IO.Path.Combine(IO.Path.GetTempPath(), "mom-ohne-lame.mp3")
+        IO.File.Delete(IO.Path.ChangeExtension(Mp3, "wav"))
+        Dim Bleiben As FormClosingEventHandler = Sub(s, e) e.Cancel = e.CloseReason = CloseReason.ApplicationExitCall
+        Dim Offen = Application.OpenForms.Cast(Of Form)().ToList()
+        Offen.ForEach(Sub(o) AddHandler o.FormClosing, Bleiben)
+        IO.File.Move("lame.exe", "lame.exe.weg")
+        Try
+            Using m As New MeldungsBeantworter(), d As New DateiDialog(Mp3)
+                F.Button29.PerformClick()
+                Assert.Single(m.Meldungen)
+            End Using
+        Finally
+            IO.File.Move("lame.exe.weg", "lame.exe")
+            Offen.ForEach(Sub(o) RemoveHandler o.FormClosing, Bleiben)
+        End Try
+        Assert.True(IO.File.Exists(IO.Path.ChangeExtension(Mp3, "wav")))
     End Sub
 
 End Class
