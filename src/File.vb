@@ -67,9 +67,9 @@ Module File
 
         BetriebsZeichenDecoder = ""
         For intZ = 0 To Len(Satz) - 1
-            If Satz.Chars(intZ) = "[" Then
+            If Satz.Chars(intZ) = "[" And intZ + 3 < Len(Satz) Then
                 ' A "[" starts a four-character token such as "[AR]"; letters match regardless of
-                ' case.
+                ' case. A "[" among the last three characters is kept as it is.
                 strBuchstabe = Satz.Chars(intZ) & Satz.Chars(intZ + 1) & Satz.Chars(intZ + 2) & Satz.Chars(intZ + 3)
                 strBuchstabe = strBuchstabe.ToUpper
 
@@ -334,7 +334,7 @@ L0:
         ' Lines come from WriteLine, which wraps each string in double quotes, so the key is
         ' matched from the second character and the closing quote is dropped. Returns "" for an
         ' empty line, a "#" comment line, a key with no value, or a line for another key.
-        If Satz = "" Or Satz = Nothing Or Mid(Satz, 2, 1) = "#" Or SuchText = Mid(Satz, 2, Len(Satz) - 2) Then Return ""
+        If Satz = "" OrElse Satz = Nothing OrElse Mid(Satz, 2, 1) = "#" OrElse SuchText = Mid(Satz, 2, Len(Satz) - 2) Then Return ""
 
         If Mid(Satz, 2, Len(SuchText)) = SuchText Then
             ' Example: for the stored line "Sprache=de" in quotes and the key "Sprache=" (8
@@ -361,7 +361,8 @@ L0:
             End If
             Aktposition = Aktposition - 1
         Loop
-        Dateiname = Mid(strPfadDateiName, 1, Aktposition - 1)
+        ' Without a dot the whole name is kept.
+        Dateiname = Mid(strPfadDateiName, 1, If(Aktposition = 0, Len(strPfadDateiName), Aktposition - 1))
         Aktposition = Len(Dateiname)
         Do While Aktposition >= 1
             If Mid(Dateiname, Aktposition, 1) = "\" Or Mid(Dateiname, Aktposition, 1) = "/" Then
@@ -391,7 +392,7 @@ L0:
                 ' Only the listed values change the speed; any other number leaves the current
                 ' settings as they are. The stored strings "32.5", "37.5" and "42.5" are matched
                 ' by 325, 375 and 425, which is how CDbl reads them when "." is a group separator,
-                ' as under a German culture.
+                ' as under a German culture, and by 32.5, 37.5 and 42.5 where "." is the decimal point.
                 Select Case dblZeichenTempo
                     Case 30
                         Hören_einprägen.RadioButton8.Checked = True
@@ -409,7 +410,7 @@ L0:
                         Geschwindigkeit = "30"
                         Hören_einprägen.StartButtonSelect()
 
-                    Case 325
+                    Case 325, 32.5
                         Hören_einprägen.RadioButton9.Checked = True
                         Hören_einprägen.RadioButton9.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 14
@@ -429,7 +430,7 @@ L0:
                         Geschwindigkeit = "35"
                         Hören_einprägen.StartButtonSelect()
 
-                    Case 375
+                    Case 375, 37.5
                         Hören_einprägen.RadioButton11.Checked = True
                         Hören_einprägen.RadioButton11.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 12
@@ -449,7 +450,7 @@ L0:
                         Geschwindigkeit = "40"
                         Hören_einprägen.StartButtonSelect()
 
-                    Case 425
+                    Case 425, 42.5
                         Hören_einprägen.RadioButton13.Checked = True
                         Hören_einprägen.RadioButton13.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 10

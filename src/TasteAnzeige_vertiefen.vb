@@ -66,6 +66,7 @@ Public Class TasteAnzeige_vertiefen
         Else
             Tasten.KeyerGeschwindigkeit = 100
             TrackBar1.Value = 100
+            Label2.Text = Tasten.KeyerGeschwindigkeit
         End If
         ' FormClosed sets this flag back to False.
         TasteAnzeigeVertiefen_aktiv = True
@@ -179,6 +180,7 @@ Public Class TasteAnzeige_vertiefen
         e.Graphics.DrawString(GanzeSeite, F1, Brushes.Black, rec, OutputFormat)
         ' The sheet is always one page, and text that does not fit inside rec is not carried over.
         e.HasMorePages = False
+        F1.Dispose() : F2.Dispose() : OutputFormat.Dispose()
     End Sub
 
     ''' <summary>

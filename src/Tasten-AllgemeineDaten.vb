@@ -110,13 +110,13 @@ Partial Public Class TasteAnzeige_einprägen
         Dim länge As Integer
 
         Zahl = Len(TX_Zeile.Text)
-        ' Only these three exact lengths get a smaller font; every other length, including longer
-        ' text, gets 50 points. For example, 40 characters are shown at 26 points.
+        ' 24 characters get 42 points, up to 32 get 32 and longer text 26; shorter text gets 50
+        ' points. For example, 40 characters are shown at 26 points.
         If Zahl = 24 Then
             länge = 42
-        ElseIf Zahl = 32 Then
+        ElseIf Zahl > 24 And Zahl <= 32 Then
             länge = 32
-        ElseIf Zahl = 40 Then
+        ElseIf Zahl > 32 Then
             länge = 26
         Else
             länge = 50
