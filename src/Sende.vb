@@ -17,16 +17,16 @@ Module Sende
         Sendetext = Sendetext.ToLower   'Text in Kleinbuchstaben umwandeln
 
         ' Clears any cancel left from an earlier send, so only a cancel during this call stops it.
-        If SoundOfZenvino.AbbruchZeiger = True Then SoundOfZenvino.AbbruchZeiger = False   'Abbruch vor dem Senden zurücksetzen
+        If SoundOfSonder.AbbruchZeiger = True Then SoundOfSonder.AbbruchZeiger = False   'Abbruch vor dem Senden zurücksetzen
         For CharZeiger = 0 To Len(Sendetext) - 1
             ' Cancel is checked only here, so it takes effect before the next character.
-            If SoundOfZenvino.AbbruchZeiger = True Then Exit Sub
+            If SoundOfSonder.AbbruchZeiger = True Then Exit Sub
 
             If Sendetext(CharZeiger) = " " Then   'wenn Character ein Leerzeichen ist,dann warte...
-                SoundOfZenvino._Wait(Pause)
+                SoundOfSonder._Wait(Pause)
             Else    'ansonsten sende Character
-                SoundOfZenvino.Play("!# " + Sendetext(CharZeiger))
-                SoundOfZenvino._Wait(konstantesEndzeichen)
+                SoundOfSonder.Play("!# " + Sendetext(CharZeiger))
+                SoundOfSonder._Wait(konstantesEndzeichen)
             End If
         Next
 
