@@ -27,7 +27,7 @@ Module AllgemeineDaten
     Public Fortschritt As System.Windows.Forms.ProgressBar = My.Forms.TasteAnzeige_einprägen.ProgressBar1
 
     Public Gehörlesen As System.Windows.Forms.CheckBox = My.Forms.TasteAnzeige_einprägen.CheckBox49
-    Public Qutittung As System.Windows.Forms.CheckBox = My.Forms.TasteAnzeige_einprägen.CheckBox46
+    Public Quittung As System.Windows.Forms.CheckBox = My.Forms.TasteAnzeige_einprägen.CheckBox46
     Public Tonausgabe As System.Windows.Forms.CheckBox = My.Forms.TasteAnzeige_einprägen.CheckBox43
     Public RX_Ein As System.Windows.Forms.CheckBox = My.Forms.TasteAnzeige_einprägen.CheckBox42
 

@@ -34,13 +34,13 @@ Module File
     ''' </summary>
     Public Function StringOhneZeichen(ByVal strSatz As String) As String
         Dim intz As Integer
-        Dim intzw As Char
+        Dim chrzw As Char
         Dim blnGut As Boolean
         StringOhneZeichen = ""
         For intz = 0 To Len(strSatz) - 1
             blnGut = True
-            For Each intzw In {"!"c, "$"c, """"c, "%"c, "&"c, "{"c, "}"c, "["c, "]"c, "\"c, "*"c, "~"c, "#"c, "ä"c, "ü"c, "ö"c}
-                If intzw = strSatz.Chars(intz) Then blnGut = False
+            For Each chrzw In {"!"c, "$"c, """"c, "%"c, "&"c, "{"c, "}"c, "["c, "]"c, "\"c, "*"c, "~"c, "#"c, "ä"c, "ü"c, "ö"c}
+                If chrzw = strSatz.Chars(intz) Then blnGut = False
             Next
             If blnGut Then StringOhneZeichen += strSatz.Chars(intz)
         Next
@@ -50,13 +50,13 @@ Module File
     ''' </summary>
     Public Function StringOhneBlankUndZeichen(ByVal strSatz As String) As String
         Dim intz As Integer
-        Dim intzw As Char
+        Dim chrzw As Char
         Dim blnGut As Boolean
         StringOhneBlankUndZeichen = ""
         For intz = 0 To Len(strSatz) - 1
             blnGut = True
-            For Each intzw In {" "c, "!"c, "§"c, "$"c, """"c, "%"c, "&"c, "{"c, "}"c, "\"c, "*"c, "~"c, "#"c, "ä"c, "ü"c, "ö"c}
-                If intzw = strSatz.Chars(intz) Then blnGut = False
+            For Each chrzw In {" "c, "!"c, "§"c, "$"c, """"c, "%"c, "&"c, "{"c, "}"c, "\"c, "*"c, "~"c, "#"c, "ä"c, "ü"c, "ö"c}
+                If chrzw = strSatz.Chars(intz) Then blnGut = False
             Next
             If blnGut Then StringOhneBlankUndZeichen += strSatz.Chars(intz)
         Next
@@ -311,7 +311,7 @@ L0:
         WriteLine(5, "RX_EIN=" & Tasten.RX_Ein)
         WriteLine(5, "Grafik=" & Tasten.Grafik)
         WriteLine(5, "Tonhöhe=" & Tasten.Tonhöhe)
-        WriteLine(5, "LautsträrkeTasten=" & Tasten.LautsträrkeTasten)
+        WriteLine(5, "LautsträrkeTasten=" & Tasten.LautstärkeTasten)
 
         WriteLine(5, "Keyer_Geschwindigkeit=" & Tasten.KeyerGeschwindigkeit)
         WriteLine(5, "Hand_Geschwindigkeit=" & Tasten.HandGeschwindigkeit)
@@ -610,7 +610,7 @@ L0:
         If SchlüsselWortSuchen("Tonhöhe=", Text) <> "" Then Tasten.Tonhöhe = SchlüsselWortSuchen("Tonhöhe=", Text)
         ' This key spelling must match the one written in SchreibeINI_Time, or the value is never
         ' found.
-        If SchlüsselWortSuchen("LautsträrkeTasten=", Text) <> "" Then Tasten.LautsträrkeTasten = SchlüsselWortSuchen("LautsträrkeTasten=", Text)
+        If SchlüsselWortSuchen("LautsträrkeTasten=", Text) <> "" Then Tasten.LautstärkeTasten = SchlüsselWortSuchen("LautsträrkeTasten=", Text)
 
         If SchlüsselWortSuchen("Keyer_Geschwindigkeit=", Text) <> "" Then
             Tasten.KeyerGeschwindigkeit = SchlüsselWortSuchen("Keyer_Geschwindigkeit=", Text)

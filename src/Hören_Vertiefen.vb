@@ -485,7 +485,7 @@ L0:
         OpenFileDialog11.AutoUpgradeEnabled = True
         Application.DoEvents()
         ' FileOk runs before ShowDialog returns OK, so the path and name used below have already
-        ' been set by OpenFileDialog1_FileOk.
+        ' been set by OpenFileDialog11_FileOk.
         If OpenFileDialog11.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Application.DoEvents()
             SchreibeINI_Time()
@@ -519,7 +519,7 @@ L0:
     End Sub
 
 
-    Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog11.FileOk
+    Private Sub OpenFileDialog11_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog11.FileOk
         Dim Laenge As Integer
 
         ' Mid from Len - 2 yields the last three characters: for "C:\T\a.TXT" (length 10) it
@@ -933,21 +933,20 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' e.Index is used without a check for -1, so the list must not be empty. The local named
-    ''' BackColor is the text colour of unselected rows. Both states draw black text, and the
-    ''' selected row sits on a SignalMarker background.
+    ''' e.Index is used without a check for -1, so the list must not be empty. Both states draw
+    ''' black text, and the selected row sits on a SignalMarker background.
     ''' </summary>
     Private Sub ListBox1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles ListBox1.DrawItem
-        Dim ForeColor As Color = Color.Black
-        Dim BackColor As Color = Color.Black
+        Dim SelectForeColor As Color = Color.Black
+        Dim NormalForeColor As Color = Color.Black
         Dim SelectBackColor As Color = SignalMarker
 
         If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
             e.Graphics.FillRectangle(New SolidBrush(SelectBackColor), e.Bounds)
-            e.Graphics.DrawString(ListBox1.Items(e.Index), e.Font, New SolidBrush(ForeColor), e.Bounds)
+            e.Graphics.DrawString(ListBox1.Items(e.Index), e.Font, New SolidBrush(SelectForeColor), e.Bounds)
         Else
             e.DrawBackground()
-            e.Graphics.DrawString(ListBox1.Items(e.Index), e.Font, New SolidBrush(BackColor), e.Bounds)
+            e.Graphics.DrawString(ListBox1.Items(e.Index), e.Font, New SolidBrush(NormalForeColor), e.Bounds)
         End If
     End Sub
 

@@ -133,7 +133,7 @@ Public Class Prolog
         Call Sende.k()
     End Sub
 
-    Private Sub Button_Tasten_Click(sender As Object, e As EventArgs) Handles Button_Tasten_Lernen.Click
+    Private Sub Button_Tasten_Lernen_Click(sender As Object, e As EventArgs) Handles Button_Tasten_Lernen.Click
         ' Both keying buttons open the same form Tasten. Akt_Geben is the only value that tells
         ' the two modes apart, so it is set before the form is shown.
         AllgemeineDaten.Akt_Geben = "Geben_Einprägen"

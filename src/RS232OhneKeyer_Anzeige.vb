@@ -68,7 +68,7 @@ Partial Public Class TasteAnzeige_einprägen
         TrackBar1.Value = CInt(Tasten.KeyerGeschwindigkeit)
         TrackBar2.Value = Tasten.Tonhöhe
         TrackBar2.TickStyle = TickStyle.None
-        TrackBar3.Value = Tasten.LautsträrkeTasten
+        TrackBar3.Value = Tasten.LautstärkeTasten
         TrackBar3.TickStyle = TickStyle.None
         Label6.Text = CStr(Tasten.KeyerGeschwindigkeit)
         ' When no letters, digits or signs are stored, AlleZahlenChecked is called as the default
@@ -183,7 +183,7 @@ Partial Public Class TasteAnzeige_einprägen
         ListBox1.Visible = False
         ' This replaces the index set above when Label6's rounded speed matches a list entry, so
         ' it must run after Label6 is filled.
-        Geschwindigket_nach_Gehörlesen()
+        Geschwindigkeit_nach_Gehörlesen()
         EmpfangeneZeichenLöschen()
         ' The random characters are set after the clear, so they start from an empty receive line.
         ZufallsZeichenFestlegen()
@@ -192,17 +192,17 @@ L0:
         TastenSound.FehlerNachricht("RS232OhneKeyer_Anzeige - Load")
     End Sub
 
-    Public Sub Geschwindigket_nach_Gehörlesen()
+    Public Sub Geschwindigkeit_nach_Gehörlesen()
         ' Rounds to the nearest ten using Math.Round's default to-even midpoint rule: 47 gives 50,
         ' 45 gives 40 and 55 gives 60. Label6 must hold an integer, or CInt throws.
         Dim Geschwindigkeit As Integer = CInt(Math.Round(CInt(Label6.Text) / 10, 0) * 10)
         ListBox1.SelectedItem = CStr(Geschwindigkeit)
     End Sub
 
-    Private Sub RS232OhneKeyer_Anzeige_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TasteAnzeige_einprägen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub RS232OhneKeyer_Anzeige_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub TasteAnzeige_einprägen_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         ' Hiding the form also raises this event; only showing it reloads the settings.
         If Me.Visible Then LoadOrVisible()
     End Sub

@@ -71,16 +71,16 @@ Partial Public Class TasteAnzeige_einprägen
     End Sub
 
     Private Sub TrackBar2_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar2.Scroll
-        ' The new pitch is stored before TastenSound.P() is called.
+        ' The new pitch is stored before TastenSound.TonErzeugen() is called.
         Tasten.Tonhöhe = TrackBar2.Value
-        TastenSound.P()
+        TastenSound.TonErzeugen()
         Button2.Select()
     End Sub
 
     Private Sub TrackBar3_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar3.Scroll
-        ' The new volume is stored before TastenSound.P() is called.
-        Tasten.LautsträrkeTasten = TrackBar3.Value
-        TastenSound.P()
+        ' The new volume is stored before TastenSound.TonErzeugen() is called.
+        Tasten.LautstärkeTasten = TrackBar3.Value
+        TastenSound.TonErzeugen()
         Button2.Select()
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class TasteAnzeige_einprägen
     Private Sub CheckBox49_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox49.CheckedChanged
         ' The speed is adjusted before the mode switch runs, the same order TrackBar1 uses after a
         ' speed change.
-        Geschwindigket_nach_Gehörlesen()
+        Geschwindigkeit_nach_Gehörlesen()
         Gehörlesen()
         Button2.Select()
     End Sub
@@ -232,11 +232,11 @@ Partial Public Class TasteAnzeige_einprägen
         Label6.Text = TrackBar1.Value
         ' Values that depend on speed are recalculated after every speed change, not only on a
         ' mode switch.
-        Geschwindigket_nach_Gehörlesen()
+        Geschwindigkeit_nach_Gehörlesen()
         Button2.Select()
     End Sub
 
-    Private Sub Geben_Anzeige_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub TasteAnzeige_einprägen_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Prolog.FormAbbruch()
     End Sub
 #End Region

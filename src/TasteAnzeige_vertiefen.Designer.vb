@@ -31,7 +31,7 @@ Partial Class TasteAnzeige_vertiefen
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Button3 = New System.Windows.Forms.Button()
-        Me.ChekBox_Betriebszeichen = New System.Windows.Forms.CheckBox()
+        Me.CheckBox_Betriebszeichen = New System.Windows.Forms.CheckBox()
         CType(Me.TrackBar1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TrackBar3, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TrackBar2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -177,15 +177,15 @@ Partial Class TasteAnzeige_vertiefen
         Me.Button3.Text = "Button3"
         Me.Button3.UseVisualStyleBackColor = False
         '
-        'ChekBox_Betriebszeichen
+        'CheckBox_Betriebszeichen
         '
-        Me.ChekBox_Betriebszeichen.AutoSize = True
-        Me.ChekBox_Betriebszeichen.Location = New System.Drawing.Point(617, 611)
-        Me.ChekBox_Betriebszeichen.Name = "ChekBox_Betriebszeichen"
-        Me.ChekBox_Betriebszeichen.Size = New System.Drawing.Size(44, 17)
-        Me.ChekBox_Betriebszeichen.TabIndex = 179
-        Me.ChekBox_Betriebszeichen.Text = "111"
-        Me.ChekBox_Betriebszeichen.UseVisualStyleBackColor = True
+        Me.CheckBox_Betriebszeichen.AutoSize = True
+        Me.CheckBox_Betriebszeichen.Location = New System.Drawing.Point(617, 611)
+        Me.CheckBox_Betriebszeichen.Name = "CheckBox_Betriebszeichen"
+        Me.CheckBox_Betriebszeichen.Size = New System.Drawing.Size(44, 17)
+        Me.CheckBox_Betriebszeichen.TabIndex = 179
+        Me.CheckBox_Betriebszeichen.Text = "111"
+        Me.CheckBox_Betriebszeichen.UseVisualStyleBackColor = True
         '
         'TasteAnzeige_vertiefen
         '
@@ -193,7 +193,7 @@ Partial Class TasteAnzeige_vertiefen
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Maroon
         Me.ClientSize = New System.Drawing.Size(1024, 690)
-        Me.Controls.Add(Me.ChekBox_Betriebszeichen)
+        Me.Controls.Add(Me.CheckBox_Betriebszeichen)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label10)
@@ -231,5 +231,5 @@ Partial Class TasteAnzeige_vertiefen
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents ChekBox_Betriebszeichen As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Betriebszeichen As System.Windows.Forms.CheckBox
 End Class

@@ -29,9 +29,9 @@ Public Class TasteAnzeige_vertiefen
         Button2.BackColor = SignalMarker
         Button2.Select()
         Button3.Text = LeseLabelTexte(160)
-        ChekBox_Betriebszeichen.Text = LeseLabelTexte(169)
-        ChekBox_Betriebszeichen.BackColor = Hintergrund
-        ChekBox_Betriebszeichen.ForeColor = Farbe
+        CheckBox_Betriebszeichen.Text = LeseLabelTexte(169)
+        CheckBox_Betriebszeichen.BackColor = Hintergrund
+        CheckBox_Betriebszeichen.ForeColor = Farbe
         '-----------------------------------------------------------------
         RX_Zeile.BackColor = Hintergrund
         RX_Zeile.Text = ""
@@ -50,7 +50,7 @@ Public Class TasteAnzeige_vertiefen
         Label10.Text = LeseLabelTexte(42)              ' Lautstärke Tasten
         ' The stored volume must lie within TrackBar3's range of -6000..0, otherwise assigning
         ' Value throws.
-        TrackBar3.Value = Tasten.LautsträrkeTasten
+        TrackBar3.Value = Tasten.LautstärkeTasten
         '-----------------------------------------------------
         Label2.Text = Tasten.KeyerGeschwindigkeit
         If Keyer_MessMethode = "PARIS" Then
@@ -71,7 +71,7 @@ Public Class TasteAnzeige_vertiefen
         ' FormClosed sets this flag back to False.
         TasteAnzeigeVertiefen_aktiv = True
         '-----------------------------------------------------
-        ChekBox_Betriebszeichen.Checked = Betriebszeichen_anzeigen
+        CheckBox_Betriebszeichen.Checked = Betriebszeichen_anzeigen
     End Sub
 
     Private Sub TasteAnzeige_vertiefen_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
@@ -90,7 +90,7 @@ Public Class TasteAnzeige_vertiefen
 
 
     '**********************************************************************************************************************************
-    Private Sub GebenVertiefen_Anzeige_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub TasteAnzeige_vertiefen_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '**********************************************************************************************************************************
         TasteAnzeigeVertiefen_aktiv = False
         ' Settings are saved before ExitTasten runs and before Prolog is shown again.
@@ -135,15 +135,15 @@ Public Class TasteAnzeige_vertiefen
     End Sub
 
     Private Sub TrackBar3_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar3.Scroll
-        Tasten.LautsträrkeTasten = TrackBar3.Value
-        ' The new volume is stored in Tasten before TastenSound.P is called.
-        TastenSound.P()
+        Tasten.LautstärkeTasten = TrackBar3.Value
+        ' The new volume is stored in Tasten before TastenSound.TonErzeugen is called.
+        TastenSound.TonErzeugen()
         Button2.Select()
     End Sub
 
     Private Sub TrackBar2_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar2.Scroll
         Tasten.Tonhöhe = TrackBar2.Value
-        TastenSound.P()
+        TastenSound.TonErzeugen()
         Button2.Select()
     End Sub
 
@@ -188,12 +188,12 @@ Public Class TasteAnzeige_vertiefen
     ''' groups never carry over.
     ''' </summary>
     Public Function ZGruppe() As String
-        Dim CountoOfZeichen As Integer = 0
+        Dim CountOfZeichen As Integer = 0
         Dim ZZ As Integer
 
 
         ZufallsZeichen = ""
-        Do While CountoOfZeichen <> 5
+        Do While CountOfZeichen <> 5
             Randomize()
             ' Rnd is in [0, 1), so ZZ is 1 to 68. Only 40 of these values add a character: 1..26
             ' letters, 27 Ø, 28..36 digits 1..9, 38..41 punctuation. 37 and 42..68 add nothing and
@@ -204,166 +204,166 @@ Public Class TasteAnzeige_vertiefen
                 ZZ = ZZ + 64
                 If ZZ = 65 Then                                 ' A
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 66 Then                                 ' B
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 67 Then                                 ' C
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 68 Then                                 ' D
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 69 Then                                 ' E
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 70 Then                                 ' F
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 71 Then                                 ' G
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 72 Then                                 ' H
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 73 Then                                 ' I
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 74 Then                                 ' J
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 75 Then                                 ' K
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 76 Then                                 ' L
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 77 Then                                 ' M
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 78 Then                                 ' N
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 79 Then                                 ' O
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 80 Then                                 ' P
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 81 Then                                 ' Q
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 82 Then                                 ' R
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 83 Then                                 ' S
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 84 Then                                 ' T
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 85 Then                                 ' U
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 86 Then                                 ' V
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 87 Then                                 ' W
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 88 Then                                 ' X
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 89 Then                                 ' Y
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 90 Then                                 ' Z
                     ZufallsZeichen = ZufallsZeichen & Chr(ZZ)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
             Else
 
 
                 If ZZ = 27 Then                                 ' Ø
                     ZufallsZeichen = ZufallsZeichen & ChrW(216)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 28 Then                                 ' 1
                     ZufallsZeichen = ZufallsZeichen & Chr(49)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 29 Then                                 ' 2
                     ZufallsZeichen = ZufallsZeichen & Chr(50)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 30 Then                                 ' 3
                     ZufallsZeichen = ZufallsZeichen & Chr(51)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 31 Then                                 ' 4
                     ZufallsZeichen = ZufallsZeichen & Chr(52)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 32 Then                                 ' 5
                     ZufallsZeichen = ZufallsZeichen & Chr(53)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 33 Then                                 ' 6
                     ZufallsZeichen = ZufallsZeichen & Chr(54)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 34 Then                                 ' 7
                     ZufallsZeichen = ZufallsZeichen & Chr(55)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 35 Then                                 ' 8
                     ZufallsZeichen = ZufallsZeichen & Chr(56)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 36 Then                                 ' 9
                     ZufallsZeichen = ZufallsZeichen & Chr(57)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 38 Then                                 ' .
                     ZufallsZeichen = ZufallsZeichen & Chr(46)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 39 Then                                 ' ?
                     ZufallsZeichen = ZufallsZeichen & Chr(63)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 40 Then                                 ' ,
                     ZufallsZeichen = ZufallsZeichen & Chr(44)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
                 If ZZ = 41 Then                                 ' /
                     ZufallsZeichen = ZufallsZeichen & Chr(47)
-                    CountoOfZeichen += 1
+                    CountOfZeichen += 1
                 End If
 
             End If
@@ -379,11 +379,11 @@ Public Class TasteAnzeige_vertiefen
         On Error GoTo Fehler
         Dim Druckvorschau As New PrintPreviewDialog
         Dim MyPageSetup As New PageSetupDialog
-        Dim doument As New Printing.PrintDocument
+        Dim Dokument As New Printing.PrintDocument
         Dim i As Integer
-        AddHandler doument.PrintPage, AddressOf Seite
+        AddHandler Dokument.PrintPage, AddressOf Seite
 
-        doument.DocumentName = "Master of Morse - Gebevorlage"
+        Dokument.DocumentName = "Master of Morse - Gebevorlage"
 
         GanzeSeite = ""
 
@@ -393,13 +393,13 @@ Public Class TasteAnzeige_vertiefen
         Next
         ' Assigning Document makes the dialog's PageSettings the document's DefaultPageSettings.
         ' Landscape therefore takes effect on the printout although the dialog is never shown.
-        MyPageSetup.Document = doument
+        MyPageSetup.Document = Dokument
         MyPageSetup.PageSettings.Landscape = True
-        doument = MyPageSetup.Document
+        Dokument = MyPageSetup.Document
 
 
 
-        Druckvorschau.Document = doument
+        Druckvorschau.Document = Dokument
 
         Druckvorschau.Width = 1030
         Druckvorschau.Height = 719
@@ -410,7 +410,7 @@ Public Class TasteAnzeige_vertiefen
 
         MyPageSetup = Nothing
         MyPageSetup = Nothing
-        doument = Nothing
+        Dokument = Nothing
         Button2.Select()
         Exit Sub
 Fehler:
@@ -480,8 +480,8 @@ Fehler:
     ''' raise Click, so LoadOrVisible can restore the flag without converting any text, and TextBox1
     ''' is emptied there first anyway.
     ''' </summary>
-    Private Sub ChekBox_Betriebszeichen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChekBox_Betriebszeichen.Click
-        Betriebszeichen_anzeigen = ChekBox_Betriebszeichen.Checked
+    Private Sub ChekBox_Betriebszeichen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Betriebszeichen.Click
+        Betriebszeichen_anzeigen = CheckBox_Betriebszeichen.Checked
         If Betriebszeichen_anzeigen Then
             AlleBetriebsZeichenEinsetzen()
         Else

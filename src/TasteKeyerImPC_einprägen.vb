@@ -9,7 +9,7 @@ Module TasteKeyerImPC_einprägen
     Public Sub KeyerTest()
         On Error GoTo L0
         ' PARIS is 50 dits and counts as 5 characters, so at KeyerGeschwindigkeit characters per
-        ' minute a dit lasts 60000 / (KeyerGeschwindigkeit * 10) ms, as in Refferenz (60 gives 100 ms).
+        ' minute a dit lasts 60000 / (KeyerGeschwindigkeit * 10) ms, as in Referenz (60 gives 100 ms).
         Dim DitZeit As Double = 6000 / Tasten.KeyerGeschwindigkeit
         Test = True
         For Each Zeichen As Char In ".--. .- .-. .. ..."

@@ -34,7 +34,7 @@ Module TasteMitZweiDrähten_einprägen
     Private Halte_Zeit As Double
     Private Pause_Zeit As Double
     Private ProzentSatz As Double = 39
-    Private Refferenz_Dit As Double
+    Private Referenz_Dit As Double
     Private MittelWert As Double
     Private Ende_Zeit As Double = 600
     Dim PauseZeiger As Boolean = False
@@ -144,8 +144,8 @@ PROC_ERR:
         On Error GoTo PROC_ERR
         ' Each pause gets 39% added before comparing. With a reference dit of 600, a letter gap
         ' needs at least 1079 and a word gap at least 3022.
-        If Zeit + Prozent(Zeit) >= Refferenz_Dit * 2.5 Then
-            If Zeit + Prozent(Zeit) >= Refferenz_Dit * 7 Then
+        If Zeit + Prozent(Zeit) >= Referenz_Dit * 2.5 Then
+            If Zeit + Prozent(Zeit) >= Referenz_Dit * 7 Then
                 AllgemeineDaten.Grafik_Zeile.Text = AllgemeineDaten.Grafik_Zeile.Text & " ; "
                 AllgemeineDaten.RX_Zeile.Text = AllgemeineDaten.RX_Zeile.Text & MorseDecoder.Decoder("/")
             Else
@@ -160,7 +160,7 @@ PROC_ERR:
 
     Public Sub IstPauseZuLang()
         Pause_Timer_Abfrage()
-        Ende_Zeit = Refferenz_Dit * 7
+        Ende_Zeit = Referenz_Dit * 7
         ' Super_Pausen_Zeiger lets the word gap be added only once per pause; pressing the key
         ' clears it again.
         If Pause_Zeit > Ende_Zeit And Not Super_Pausen_Zeiger And Pausen_Zeiger Then
@@ -184,12 +184,12 @@ PROC_ERR:
         Exit Function
     End Function
 
-    Public Sub Refferenz(ByVal Zeit As Double)
+    Public Sub Referenz(ByVal Zeit As Double)
         ' Half-weight running average: an old value of 600 and a new time of 500 give 550. The
         ' first value starts it.
         If MittelWert = 0 Then MittelWert = Zeit
         MittelWert = Math.Round((MittelWert + Zeit) / 2, 2)
-        Refferenz_Dit = MittelWert
+        Referenz_Dit = MittelWert
         ' 60000 / dit in tenths of a millisecond: a dit of 600 shows as 100.
         AllgemeineDaten.Gesch.Text = Math.Round(60000 / MittelWert, 0)
 
@@ -211,21 +211,21 @@ PROC_ERR:
         If aktZeit + Prozent(aktZeit) > letzteZeit And aktZeit - Prozent(aktZeit) < letzteZeit Then
             If letztesBit = "Dit" Then
                 Dit()
-                Refferenz(aktZeit)
+                Referenz(aktZeit)
             Else
                 Dah()
                 ' A dah counts as three dits for the speed reference.
-                Refferenz(aktZeit / 3)
+                Referenz(aktZeit / 3)
             End If
         Else
             If aktZeit > letzteZeit Then
                 Dah()
                 letztesBit = "Dah"
-                Refferenz(aktZeit / 3)
+                Referenz(aktZeit / 3)
             Else
                 Dit()
                 letztesBit = "Dit"
-                Refferenz(aktZeit)
+                Referenz(aktZeit)
             End If
         End If
         letzteZeit = aktZeit
@@ -246,7 +246,7 @@ PROC_ERR:
         Else : AllgemeineDaten.RX_Zeile = TasteAnzeige_vertiefen.TextBox1
         End If
 
-        TastenSound.P()
+        TastenSound.TonErzeugen()
         Call TimerInit()
         Do Until ExitFlag
             ' The loop polls the port constantly. DoEvents keeps the form responsive and lets

@@ -7,7 +7,7 @@ Public Class Tasten
     Public Gruppen_Zahl As Integer = 1
     Public KeyerGeschwindigkeit As Integer = 60
     Public HandGeschwindigkeit As Integer = 60
-    Public LautsträrkeTasten As Integer = 0
+    Public LautstärkeTasten As Integer = 0
     Public Tonhöhe As Integer = 800
     Public Ton_Ein As String = "EIN"
     Public FB_Ein As String = "EIN"

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Holds the single DirectSound device and looping tone buffer. P must run before Ton_An, which
+''' Holds the single DirectSound device and looping tone buffer. TonErzeugen must run before Ton_An, which
 ''' uses dsBuffer without a Nothing check.
 ''' </summary>
 Module TastenSound
@@ -15,7 +15,7 @@ Module TastenSound
     Dim Ton_läuft As Boolean
     Public HilfsBuffer(1) As Short
 
-    Public Sub P()
+    Public Sub TonErzeugen()
         On Error GoTo Fehler
         Dim Amplitude As Integer
         Dim Bufferlänge As Double
@@ -69,23 +69,23 @@ Module TastenSound
         Next
 
         ' Volume is in hundredths of a decibel, with 0 as full level.
-        dsBuffer.Volume = Tasten.LautsträrkeTasten
+        dsBuffer.Volume = Tasten.LautstärkeTasten
         dsBuffer.Write(0, HilfsBuffer, Microsoft.DirectX.DirectSound.LockFlag.EntireBuffer)
 
         Exit Sub
 Fehler:
-        FehlerNachricht("TastenSound.P")
+        FehlerNachricht("TastenSound.TonErzeugen")
     End Sub
 
     Public Sub Ton_An()
         Dim v As Integer
         If Not Ton_läuft And Tasten.Ton_Ein = "EIN" Then
-            ' Playback starts muted and is then stepped up. With LautsträrkeTasten 0 and Fade_IN
+            ' Playback starts muted and is then stepped up. With LautstärkeTasten 0 and Fade_IN
             ' 10 the step is 600, giving -6000, -5400, ... 0. A Fade_IN of zero throws, and a step
             ' that rounds to 0 never ends the loop.
             dsBuffer.Volume = -6000
             dsBuffer.Play(0, Microsoft.DirectX.DirectSound.BufferPlayFlags.Looping)          'Ton Anmachen
-            For v = -6000 To Tasten.LautsträrkeTasten Step CInt(CInt((6000 - Tasten.LautsträrkeTasten) / Tasten.Fade_IN))
+            For v = -6000 To Tasten.LautstärkeTasten Step CInt(CInt((6000 - Tasten.LautstärkeTasten) / Tasten.Fade_IN))
                 dsBuffer.Volume = v
             Next
             Ton_läuft = True
@@ -94,12 +94,12 @@ Fehler:
 
     Public Sub Ton_AUS()
         Dim v As Integer
-        ' This check lets Ton_AUS run before P, e.g. from FehlerNachricht.
+        ' This check lets Ton_AUS run before TonErzeugen, e.g. from FehlerNachricht.
         If dsBuffer IsNot Nothing Then
             If Ton_läuft Then
-                ' This mirrors the fade-in. With LautsträrkeTasten 0 and Fade_OUT 10 the step is
+                ' This mirrors the fade-in. With LautstärkeTasten 0 and Fade_OUT 10 the step is
                 ' -600, and the same zero rules hold for Fade_OUT.
-                For v = Tasten.LautsträrkeTasten To -6000 Step CInt(CInt((-6000 + Tasten.LautsträrkeTasten) / Tasten.Fade_OUT))
+                For v = Tasten.LautstärkeTasten To -6000 Step CInt(CInt((-6000 + Tasten.LautstärkeTasten) / Tasten.Fade_OUT))
                     dsBuffer.Volume = v
                 Next
                 Ton_läuft = False

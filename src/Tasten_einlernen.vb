@@ -415,10 +415,10 @@ Error_AnKlicken:
     Public Sub ZufallsZeichenFestlegen()
         Dim t As Integer = 1
         Dim vv As Integer
-        ' EineZahlAusgewaelt also counts the punctuation boxes and EinBuchstabeAusgewaehlt also
+        ' EineZahlAusgewaehlt also counts the punctuation boxes and EinBuchstabeAusgewaehlt also
         ' counts the procedural-sign boxes, so selecting only those still builds groups. With
         ' nothing selected TX_Zeile keeps its old text.
-        If EineZahlAusgewaelt() Or EinBuchstabeAusgewaehlt() Then
+        If EineZahlAusgewaehlt() Or EinBuchstabeAusgewaehlt() Then
 
             TX_Zeile.Text = ""
 
@@ -515,7 +515,7 @@ Error_AnKlicken:
     ''' <summary>
     ''' True when any digit box or any of the listed punctuation boxes is checked.
     ''' </summary>
-    Public Function EineZahlAusgewaelt() As Boolean
+    Public Function EineZahlAusgewaehlt() As Boolean
         If CheckBox27.Checked Or CheckBox28.Checked Or CheckBox29.Checked Or CheckBox30.Checked Or CheckBox31.Checked Or _
             CheckBox32.Checked Or CheckBox33.Checked Or CheckBox34.Checked Or CheckBox35.Checked Or CheckBox36.Checked Or _
             CheckBox61.Checked Or CheckBox50.Checked Or CheckBox59.Checked Or CheckBox55.Checked Or CheckBox53.Checked Or _

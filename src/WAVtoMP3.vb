@@ -21,7 +21,7 @@ Module WAVtoMP3
     Dim Zeichen_Pause() As Byte = {0, 0, 0, 0}
     Dim Gruppen_Pause() As Byte = {0, 0, 0, 0}
 
-    Dim aktPath As String = My.Computer.FileSystem.CurrentDirectory + "\Daten\"
+    Dim aktDatenPfad As String = My.Computer.FileSystem.CurrentDirectory + "\Daten\"
     Dim aktPfad As String = My.Computer.FileSystem.CurrentDirectory
     Dim LAME As String = aktPfad + "\lame.exe"
 
@@ -130,9 +130,9 @@ Fehler:
         On Error GoTo Fehler
         If Data Is Nothing Then
             PausenArraysFormatieren()
-            ErsteWavToArray(aktPath & FileName)
+            ErsteWavToArray(aktDatenPfad & FileName)
         Else
-            WeiterWaveToArray(aktPath & FileName)
+            WeiterWaveToArray(aktDatenPfad & FileName)
         End If
         Form5.ProgressbarTick(1)
         Exit Sub

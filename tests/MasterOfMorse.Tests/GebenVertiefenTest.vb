@@ -56,7 +56,7 @@ Public Class GebenVertiefenTest
     End Sub
 
     Private Sub Betriebszeichen_klicken()
-        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(V.ChekBox_Betriebszeichen, {EventArgs.Empty})
+        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(V.CheckBox_Betriebszeichen, {EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -97,7 +97,7 @@ Public Class GebenVertiefenTest
         Assert.NotSame(Ton, TastenSound.dsBuffer)
         Assert.Equal(CShort(10000 * Math.Sin(2 * Math.PI * 900 / 44100)), TastenSound.HilfsBuffer(1))
         Schieben(V.TrackBar3, -1500)
-        Assert.Equal(-1500, T.LautsträrkeTasten)
+        Assert.Equal(-1500, T.LautstärkeTasten)
         Assert.Equal(-1500, TastenSound.dsBuffer.Volume)
     End Sub
 
@@ -144,7 +144,7 @@ Public Class GebenVertiefenTest
     <Fact>
     Public Sub Keyertest_gibt_PARIS_im_Tempo_des_Reglers()
         Dim A = Formular(Of TasteAnzeige_einprägen)()
-        TastenSound.P()
+        TastenSound.TonErzeugen()
         Schieben(A.TrackBar1, 50)
         Dim Während As Boolean
         Dim Beobachter As New Thread(Sub()

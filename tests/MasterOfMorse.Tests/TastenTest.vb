@@ -226,7 +226,7 @@ Public Class TastenTest
                  Geben("-")
              End Sub)
         Assert.Equal(1000, T.Tonhöhe)
-        Assert.Equal(-1000, T.LautsträrkeTasten)
+        Assert.Equal(-1000, T.LautstärkeTasten)
         Assert.NotSame(Töne(0), Töne(1))
         ' One channel of the samples, as the buffer's format plays them, crosses zero twice per period.
         Dim Kanäle As Integer = TastenSound.wvFormat.Channels
