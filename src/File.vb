@@ -404,7 +404,7 @@ L0:
                         ' Pauses scale with PunktAbstand, which falls from 15 at speed 30 to 3 at
                         ' speed 90. Example at speed 50: PunktAbstand 8, ZeichenPause = 8 *
                         ' DitZeit, GruppenPause = 8 * 2.4 = 19.2 * DitZeit.
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 15
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "30"
@@ -414,7 +414,7 @@ L0:
                         Hören_einprägen.RadioButton9.Checked = True
                         Hören_einprägen.RadioButton9.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 14
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 14
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "32.5"
@@ -424,7 +424,7 @@ L0:
                         Hören_einprägen.RadioButton10.Checked = True
                         Hören_einprägen.RadioButton10.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 13
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 13
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "35"
@@ -434,7 +434,7 @@ L0:
                         Hören_einprägen.RadioButton11.Checked = True
                         Hören_einprägen.RadioButton11.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 12
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 12
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "37.5"
@@ -444,7 +444,7 @@ L0:
                         Hören_einprägen.RadioButton12.Checked = True
                         Hören_einprägen.RadioButton12.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 11
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 11
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "40"
@@ -454,7 +454,7 @@ L0:
                         Hören_einprägen.RadioButton13.Checked = True
                         Hören_einprägen.RadioButton13.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 10
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 10
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "42.5"
@@ -464,7 +464,7 @@ L0:
                         Hören_einprägen.RadioButton19.Checked = True
                         Hören_einprägen.RadioButton19.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 9
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 9
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "45"
@@ -474,7 +474,7 @@ L0:
                         Hören_einprägen.RadioButton20.Checked = True
                         Hören_einprägen.RadioButton20.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 8
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 8
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "50"
@@ -484,7 +484,7 @@ L0:
                         Hören_einprägen.RadioButton18.Checked = True
                         Hören_einprägen.RadioButton18.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 7
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 7
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "55"
@@ -494,7 +494,7 @@ L0:
                         Hören_einprägen.RadioButton14.Checked = True
                         Hören_einprägen.RadioButton14.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 6
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 6
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "60"
@@ -504,7 +504,7 @@ L0:
                         Hören_einprägen.RadioButton15.Checked = True
                         Hören_einprägen.RadioButton15.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 5
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 5
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "70"
@@ -514,7 +514,7 @@ L0:
                         Hören_einprägen.RadioButton16.Checked = True
                         Hören_einprägen.RadioButton16.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 4
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 4
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "80"
@@ -524,7 +524,7 @@ L0:
                         Hören_einprägen.RadioButton17.Checked = True
                         Hören_einprägen.RadioButton17.ForeColor = SignalMarker
                         SoundOfSonder.PunktAbstand = 3
-                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * 3
+                        SoundOfSonder.ZeichenPause = SoundOfSonder.DitZeit * SoundOfSonder.PunktAbstand
                         SoundOfSonder.GruppenPause = SoundOfSonder.ZeichenPause * 2.4
                         Hören_einprägen.Geschwindigkeit_Ausgewählt = SoundOfSonder.PunktAbstand
                         Geschwindigkeit = "90"

@@ -9,8 +9,8 @@ Module SoundOfSonder
 
     Public DitZeit As Double = 0.06
     Public PunktAbstand As Double = 8
-    Public ZeichenPause As Double = DitZeit * 8
-    Public GruppenPause As Double = DitZeit * 8 * 2.4
+    Public ZeichenPause As Double = DitZeit * PunktAbstand
+    Public GruppenPause As Double = DitZeit * PunktAbstand * 2.4
 
     Public LautStaerke As Integer = 5
     Public INI_Datei As String = ""
