@@ -260,7 +260,6 @@ Public Class Hören_Vertiefen
                     End If
                 Loop Until index < 0
             Loop While bytesRead <> 0
-            Stream.Close()
         End Using
         Return lineCount
 
@@ -387,7 +386,6 @@ L0:
     Sub ZufallsatzVorbereiten(ByVal DateiName As String, ByVal MsgNr As Integer)
         Dim i As DialogResult
         Dim satz As String = ""
-        Dim Textstück As String = ""
         ' The outer loop draws a new random line and the inner loop replays the same line. After
         ' keying, the text of MsgNr waits for the user before the solution is shown. Then Yes
         ' draws the next line, No replays the current one and Cancel ends the exercise.
@@ -437,7 +435,7 @@ L0:
     Sub FortschrittsBalken()
         ' ProgressBar1 keeps its default Maximum of 100. Setting Value above Maximum throws, so
         ' the bar wraps to 1 instead.
-        If ProgressBar1.Value >= 100 Then
+        If ProgressBar1.Value >= ProgressBar1.Maximum Then
             ProgressBar1.Value = 1
         Else
             ProgressBar1.Value = ProgressBar1.Value + 1
@@ -465,7 +463,6 @@ L0:
     '***************************************************************************************************************************
     Sub EigeneTexte()
         On Error GoTo L0
-        Dim satz As String = ""
         Dim Textstück As String = ""
         If Abbrechen_Zeiger Then
             Exit Sub

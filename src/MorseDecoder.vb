@@ -113,7 +113,6 @@ Module MorseDecoder
                 Case 256 : Decoder = Decoder + "[HH]"
                 Case 11659 : Decoder = Decoder + "[CQ]"
                 Case 5231 : Decoder = Decoder + "[BK]"
-                Case 158 : Decoder = Decoder + "[AS]"
                 Case 2587 : Decoder = Decoder + "[CL]"
                 Case 2143 : Decoder = Decoder + "-"
                 Case 2899 : Decoder = Decoder + ")"

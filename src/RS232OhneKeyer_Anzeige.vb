@@ -65,7 +65,7 @@ Partial Public Class TasteAnzeige_einprägen
         Else
             Tasten.KeyerGeschwindigkeit = 100
         End If
-        TrackBar1.Value = CInt(Tasten.KeyerGeschwindigkeit)
+        TrackBar1.Value = Tasten.KeyerGeschwindigkeit
         TrackBar2.Value = Tasten.Tonhöhe
         TrackBar2.TickStyle = TickStyle.None
         TrackBar3.Value = Tasten.LautstärkeTasten

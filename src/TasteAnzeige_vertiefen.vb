@@ -65,7 +65,7 @@ Public Class TasteAnzeige_vertiefen
             TrackBar1.Value = Tasten.KeyerGeschwindigkeit
         Else
             Tasten.KeyerGeschwindigkeit = 100
-            TrackBar1.Value = 100
+            TrackBar1.Value = Tasten.KeyerGeschwindigkeit
             Label2.Text = Tasten.KeyerGeschwindigkeit
         End If
         ' FormClosed sets this flag back to False.
@@ -408,7 +408,6 @@ Public Class TasteAnzeige_vertiefen
         ' Document property, so clearing the locals below does not close it.
         Druckvorschau.Show()
 
-        MyPageSetup = Nothing
         MyPageSetup = Nothing
         Dokument = Nothing
         Button2.Select()

@@ -181,7 +181,6 @@ PROC_ERR:
 
     Public Function Prozent(ByVal Zahl As Double) As Double 'Berechnet die Prozentzahl
         Prozent = ((Zahl / 100) * ProzentSatz)
-        Exit Function
     End Function
 
     Public Sub Referenz(ByVal Zeit As Double)

@@ -38,7 +38,7 @@ Module TastenSound
         wvFormat.SamplesPerSecond = 44100
         ' Mono 16 bit gives 1 * 16 / 8 = 2 bytes per frame and 44100 * 2 = 88200 bytes per
         ' second.
-        wvFormat.BlockAlign = CShort(CShort(wvFormat.Channels * wvFormat.BitsPerSample) / 8)
+        wvFormat.BlockAlign = CShort(wvFormat.Channels * wvFormat.BitsPerSample / 8)
         wvFormat.AverageBytesPerSecond = wvFormat.SamplesPerSecond * wvFormat.BlockAlign
 
         Beschreibung = New Microsoft.DirectX.DirectSound.BufferDescription(wvFormat)
@@ -64,7 +64,7 @@ Module TastenSound
         ' This stays well inside the Short range, so CShort of each sample cannot overflow.
         Amplitude = 10000
 
-        For Hilfsindex = 0 To CInt(wvFormat.SamplesPerSecond * Längeinsec) Step 1
+        For Hilfsindex = 0 To CInt(wvFormat.SamplesPerSecond * Längeinsec)
             HilfsBuffer(Hilfsindex) = CShort(Amplitude * System.Math.Sin(2 * System.Math.PI * Tonhöhe * Hilfsindex / wvFormat.SamplesPerSecond))
         Next
 
@@ -85,7 +85,7 @@ Fehler:
             ' that rounds to 0 never ends the loop.
             dsBuffer.Volume = -6000
             dsBuffer.Play(0, Microsoft.DirectX.DirectSound.BufferPlayFlags.Looping)          'Ton Anmachen
-            For v = -6000 To Tasten.LautstärkeTasten Step CInt(CInt((6000 - Tasten.LautstärkeTasten) / Tasten.Fade_IN))
+            For v = -6000 To Tasten.LautstärkeTasten Step CInt((6000 - Tasten.LautstärkeTasten) / Tasten.Fade_IN)
                 dsBuffer.Volume = v
             Next
             Ton_läuft = True
@@ -99,7 +99,7 @@ Fehler:
             If Ton_läuft Then
                 ' This mirrors the fade-in. With LautstärkeTasten 0 and Fade_OUT 10 the step is
                 ' -600, and the same zero rules hold for Fade_OUT.
-                For v = Tasten.LautstärkeTasten To -6000 Step CInt(CInt((-6000 + Tasten.LautstärkeTasten) / Tasten.Fade_OUT))
+                For v = Tasten.LautstärkeTasten To -6000 Step CInt((-6000 + Tasten.LautstärkeTasten) / Tasten.Fade_OUT)
                     dsBuffer.Volume = v
                 Next
                 Ton_läuft = False
@@ -113,10 +113,10 @@ Fehler:
         ' Error 57 is the VB device I/O error. With the port open the program always ends,
         ' whichever button is pressed.
         If Err.Number = 57 And Tasten.SerialPort1.IsOpen Then
-            Dim Antwort As MsgBoxResult = MsgBox("Modul: " & Routine & ControlChars.CrLf & ControlChars.CrLf _
+            MsgBox("Modul: " & Routine & ControlChars.CrLf & ControlChars.CrLf _
                                                   & "COM - Port - Error" & ControlChars.CrLf & ControlChars.CrLf _
                                                    & "Nr.: " & Err.Number.ToString _
-                                                   & "   -   " & Err.Description.ToString _
+                                                   & "   -   " & Err.Description _
                                                    & ControlChars.CrLf _
                                                    & "Kritischer Fehler erkannt", _
                                                    MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "Master of Morse")
@@ -130,7 +130,7 @@ Fehler:
         Else
             Dim Antwort As MsgBoxResult = MsgBox("Modul: " & Routine & ControlChars.CrLf _
                                  & "Nr.: " & Err.Number.ToString _
-                                 & "   -   " & Err.Description.ToString _
+                                 & "   -   " & Err.Description _
                                    , MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "Master of Morse")
             ' OK returns to the caller's handler, which then leaves its routine. Only Cancel ends
             ' the program.

@@ -30,7 +30,6 @@ Public Class TextBoxDrucken
         Dim Rect As New Rectangle(leftMargin, topMargin, 0, 0)
 
         Dim drawfont As New System.Drawing.Font(Font, FontSize, FontStyle)
-        Dim drawbrush As Brush = ForeColor
         ' A lone space measures zero width unless trailing spaces are measured.
         Dim MessFormat As StringFormat = CType(StringFormat.GenericTypographic().Clone(), StringFormat)
         MessFormat.FormatFlags = MessFormat.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
@@ -58,11 +57,11 @@ Public Class TextBoxDrucken
 
         If IsPrinting Then
             For lop As Integer = PosInStr To Coll.Count - 1
-                Dim sNextChar As String = Coll.Item(lop).ToString
+                Dim sNextChar As String = Coll(lop)
                 Dim size As System.Drawing.SizeF = e.Graphics.MeasureString(sNextChar, drawfont, 8, MessFormat)
                 Rect.Width = size.Width
                 ' A line break is not drawn: vbLf starts a new line, vbCr is skipped.
-                If sNextChar <> vbCr And sNextChar <> vbLf Then e.Graphics.DrawString(sNextChar, drawfont, drawbrush, Rect.X, Rect.Y)
+                If sNextChar <> vbCr And sNextChar <> vbLf Then e.Graphics.DrawString(sNextChar, drawfont, ForeColor, Rect.X, Rect.Y)
 
 
                 If Rect.X + size.Width < rightSpot And sNextChar <> vbLf Then

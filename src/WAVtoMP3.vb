@@ -33,7 +33,7 @@ Module WAVtoMP3
         SoundOfSonder.AbbruchZeiger = True
         MsgBox("Modul: WAVEtoMP3 Routine: " & Routine & ControlChars.CrLf _
                & Err.Number.ToString _
-               & "   -   " & Err.Description.ToString _
+               & "   -   " & Err.Description _
                & ControlChars.CrLf & ControlChars.CrLf _
                & File.LeseLabelTexte(118), _
                MsgBoxStyle.Critical, "Master of Morse")
@@ -142,9 +142,9 @@ Fehler:
 
     Public Sub Add_ZeichenPauseToArray(ByVal Pause As Integer)
         On Error GoTo Fehler
-        Dim j As Integer = 1
+        Dim j As Integer
         ' A Pause of 0 or less appends nothing but still ticks the progress bar.
-        For j = 1 To Pause Step 1
+        For j = 1 To Pause
             Add_Array_Data(Zeichen_Pause)
         Next j
         Form5.ProgressbarTick(1)
@@ -155,8 +155,8 @@ Fehler:
 
     Public Sub Add_GruppenpauseToArray(ByVal Pause As Integer)
         On Error GoTo Fehler
-        Dim j As Integer = 1
-        For j = 1 To Pause Step 1
+        Dim j As Integer
+        For j = 1 To Pause
             Add_Array_Data(Gruppen_Pause)
         Next j
         Form5.ProgressbarTick(1)
@@ -168,17 +168,14 @@ Fehler:
     Public Function PfadPräfix(ByVal strPfadDateiName As String) As String
         On Error GoTo Fehler
         Dim j As Integer
-        Dim strPfadPräfix As String
 
         ' Returns the name up to and including the last dot, e.g. "C:\a\b.mp3" gives "C:\a\b.",
         ' which SaveArrayToWave turns into "C:\a\b.wav". Without a dot the result is empty.
         For j = Len(strPfadDateiName) To 1 Step -1
             If Mid(strPfadDateiName, j, 1) = "." Then Exit For
         Next
-        strPfadPräfix = Mid(strPfadDateiName, 1, j)
 
-        Return strPfadPräfix
-        Exit Function
+        Return Mid(strPfadDateiName, 1, j)
 
 Fehler:
         FehlerNachricht("PfadPräfix")
@@ -188,17 +185,14 @@ Fehler:
     Public Function PfadSolo(ByVal strPfadDateiName As String) As String
         On Error GoTo Fehler
         Dim j As Integer
-        Dim strPfadPräfix As String = ""
 
         ' Returns the folder without its trailing "\" or "/", e.g. "C:\a\b.mp3" gives "C:\a".
         ' Without either, j ends at 0 and Mid with length -1 throws.
         For j = Len(strPfadDateiName) To 1 Step -1
             If Mid(strPfadDateiName, j, 1) = "\" Or Mid(strPfadDateiName, j, 1) = "/" Then Exit For
         Next
-        strPfadPräfix = Mid(strPfadDateiName, 1, j - 1)
 
-        Return strPfadPräfix
-        Exit Function
+        Return Mid(strPfadDateiName, 1, j - 1)
 
 Fehler:
         FehlerNachricht("PfadSolo")
@@ -244,8 +238,6 @@ Fehler:
             Return ""
         End If
 
-        Exit Function
-
 Fehler:
         FehlerNachricht("Analyse_MP3")
 
@@ -269,7 +261,6 @@ Fehler:
         Form5.ProgressbarTick(1)
 
         Return MP3Pfad
-        Exit Function
 
 Fehler:
 
@@ -336,10 +327,7 @@ Fehler:
         fs.Write(Data, 0, Data.Length) 'Datei schreiben
         fs.Close()
 
-        SaveFileDialog1 = Nothing
         Return True
-
-        Exit Function
 Fehler:
         FehlerNachricht("SaveArrayToWave")
     End Function
