@@ -479,7 +479,7 @@ Fehler:
     ''' raise Click, so LoadOrVisible can restore the flag without converting any text, and TextBox1
     ''' is emptied there first anyway.
     ''' </summary>
-    Private Sub ChekBox_Betriebszeichen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Betriebszeichen.Click
+    Private Sub CheckBox_Betriebszeichen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Betriebszeichen.Click
         Betriebszeichen_anzeigen = CheckBox_Betriebszeichen.Checked
         If Betriebszeichen_anzeigen Then
             AlleBetriebsZeichenEinsetzen()
