@@ -1,6 +1,6 @@
 ''' <summary>
-''' Holds the single DirectSound device and looping tone buffer. TonErzeugen must run before Ton_An, which
-''' uses dsBuffer without a Nothing check.
+''' Holds the single DirectSound device and looping tone buffer. TonErzeugen must run before
+''' Ton_An, which uses dsBuffer without a Nothing check.
 ''' </summary>
 Module TastenSound
     Public DS As Microsoft.DirectX.DirectSound.Device
